@@ -1,0 +1,9 @@
+Public Class frmDevice
+
+    ''' <summary>
+    ''' Closing is all this window does; its description text is fixed.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Me.Close()
+    End Sub
+End Class

@@ -1,0 +1,51 @@
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents 退出ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 功能报表OToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 客户报表ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 造访报录ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 预约报表ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 销售报表ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 产品报表ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 设备管理PToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 帮助中心HToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 帮助文档ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 注册ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 关于ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PanelDockContainer2 As DevComponents.DotNetBar.PanelDockContainer
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents btnY As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btn0 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnX As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btn9 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btn8 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btn7 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btn6 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btn5 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btn4 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btn3 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btn2 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btn1 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX3 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnDel As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents ButtonX1 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents txtTelcode As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents Bar3 As DevComponents.DotNetBar.Bar
+    Friend WithEvents LabelItem1 As DevComponents.DotNetBar.LabelItem
+    Friend WithEvents ExpandablePanel2 As DevComponents.DotNetBar.ExpandablePanel
+    Friend WithEvents ExpandablePanel1 As DevComponents.DotNetBar.ExpandablePanel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents tmrTasks As System.Windows.Forms.Timer
+    Friend WithEvents ntiTray As System.Windows.Forms.NotifyIcon
+    Friend WithEvents AxUsbPhoneBoxCtrl1 As AxUSBPHONEBOXCTRLLib.AxUsbPhoneBoxCtrl
+    Friend WithEvents lblTelephone As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ImageList2 As System.Windows.Forms.ImageList
+    Friend WithEvents lsvAllTel As System.Windows.Forms.ListView
+    Friend WithEvents cmsAllTel As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuDelTel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tmrFont As System.Windows.Forms.Timer
+End Class
