@@ -513,7 +513,7 @@ namespace USBPHONEBOXCTRLLib
     [System.Runtime.InteropServices.Guid("91367A7C-5602-4747-8177-5FC4AE1FE3AC")]
     [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable | System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Reflection.DefaultMember("_EnableWatchDog")]
-    public interface _DUsbPhoneBoxCtrl
+    public partial interface _DUsbPhoneBoxCtrl
     {
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall, MethodCodeType = System.Runtime.CompilerServices.MethodCodeType.Runtime)]
         [System.Runtime.InteropServices.DispId(3)]
@@ -629,7 +629,7 @@ namespace USBPHONEBOXCTRLLib
     [System.Reflection.DefaultMember("_EnableWatchDog")]
     [System.Runtime.InteropServices.ComSourceInterfaces("USBPHONEBOXCTRLLib._DUsbPhoneBoxCtrlEvents\0\0")]
     [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate | System.Runtime.InteropServices.TypeLibTypeFlags.FLicensed | System.Runtime.InteropServices.TypeLibTypeFlags.FControl)]
-    public class UsbPhoneBoxCtrlClass : USBPHONEBOXCTRLLib._DUsbPhoneBoxCtrl, USBPHONEBOXCTRLLib.UsbPhoneBoxCtrl, USBPHONEBOXCTRLLib._DUsbPhoneBoxCtrlEvents_Event
+    public partial class UsbPhoneBoxCtrlClass : USBPHONEBOXCTRLLib._DUsbPhoneBoxCtrl, USBPHONEBOXCTRLLib.UsbPhoneBoxCtrl, USBPHONEBOXCTRLLib._DUsbPhoneBoxCtrlEvents_Event
     {
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall, MethodCodeType = System.Runtime.CompilerServices.MethodCodeType.Runtime)]
         [System.Runtime.InteropServices.DispId(3)]
