@@ -83,8 +83,9 @@ Public Class frmBFSeek
             Try
                 Dim drDel As DataRow
                 drDel = dsBF.Tables("visit").Rows(DataGridView1.CurrentRow.Index)
+                DeleteVisit(drDel("id"))
                 drDel.Delete()
-                daBF.Update(dsBF, "visit")
+                dsBF.AcceptChanges()
             Catch ex As Exception
 
             End Try

@@ -15,6 +15,7 @@ Public Class frmBooking
                 End With
 
                 frmCus.daYY.Update(frmCus.dsYY, "booking")
+                SaveVisitTime(txtid.Text, DateTimePicker1.Value, DateTimePicker2.Value)
             Catch ex As Exception
 
             End Try
@@ -78,6 +79,7 @@ Public Class frmBooking
                 frmCus.dsYY.Tables("booking").Rows.Add(row)
 
                 frmCus.daYY.Update(frmCus.dsYY, "booking")
+                SaveVisitTime(id, DateTimePicker1.Value, DateTimePicker2.Value)
 
             Catch ex As Exception
                 MsgBox(ex.ToString)

@@ -300,7 +300,7 @@ Partial Public Class frmMain
         ToolStripStatusLabel1.Text = Format(Now(), "yyyy年MM月dd日,dddd") & "  " & Format(Now(), "HH:mm:ss")
     End Sub
 
-    Private Sub mnuShow_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub mnuShow_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuShow.Click
         ShowInTaskbar = True
         Show()
         WindowState = FormWindowState.Maximized
@@ -315,7 +315,7 @@ Partial Public Class frmMain
         Activate()
     End Sub
 
-    Private Sub mnuExit_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub mnuExit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuExit.Click
         Me.Close()
     End Sub
 

@@ -40,6 +40,9 @@ Partial Public Class frmMain
     Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
     Friend WithEvents tmrTasks As System.Windows.Forms.Timer
     Friend WithEvents ntiTray As System.Windows.Forms.NotifyIcon
+    Friend WithEvents cmsTray As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuShow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuExit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AxUsbPhoneBoxCtrl1 As AxUSBPHONEBOXCTRLLib.AxUsbPhoneBoxCtrl
     Friend WithEvents lblTelephone As System.Windows.Forms.Label
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox

@@ -671,7 +671,7 @@ Partial Public Class frmMain
         AboutUs.ShowDialog()
     End Sub
 
-    Private Sub FindToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindToolStripButton.Click
+    Private Sub FindToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindToolStripButton.Click, 帮助文档ToolStripMenuItem.Click
         System.Diagnostics.Process.Start("http://www.vendor.example/products/TalmeZa/")
     End Sub
 

@@ -122,6 +122,9 @@ Partial Class frmMain
         Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
         Me.tmrTasks = New System.Windows.Forms.Timer(Me.components)
         Me.ntiTray = New System.Windows.Forms.NotifyIcon(Me.components)
+        Me.cmsTray = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.mnuShow = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem
         Me.ImageList2 = New System.Windows.Forms.ImageList(Me.components)
         Me.tmrFont = New System.Windows.Forms.Timer(Me.components)
         Me.cmsCusGroupTree = New System.Windows.Forms.ContextMenuStrip(Me.components)
@@ -512,7 +515,7 @@ Partial Class frmMain
         Me.AxUsbPhoneBoxCtrl1.Enabled = True
         Me.AxUsbPhoneBoxCtrl1.Location = New System.Drawing.Point(41, 42)
         Me.AxUsbPhoneBoxCtrl1.Name = "AxUsbPhoneBoxCtrl1"
-        Me.AxUsbPhoneBoxCtrl1.OcxState = CType(resources.GetObject("AxUsbPhoneBoxCtrl1.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.AxUsbPhoneBoxCtrl1.OcxState = CType(resources.GetObject("AxUsbPhoneBoxCtrl1.OcxState"), AxUSBPHONEBOXCTRLLib.AxUsbPhoneBoxCtrl.State)
         Me.AxUsbPhoneBoxCtrl1.Size = New System.Drawing.Size(100, 48)
         Me.AxUsbPhoneBoxCtrl1.TabIndex = 1
         '
@@ -1290,6 +1293,22 @@ Partial Class frmMain
         Me.ntiTray.Icon = CType(resources.GetObject("ntiTray.Icon"), System.Drawing.Icon)
         Me.ntiTray.Text = "电话宝-CRM客户管理系统"
         Me.ntiTray.Visible = True
+        Me.ntiTray.ContextMenuStrip = Me.cmsTray
+        '
+        'cmsTray
+        '
+        Me.cmsTray.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuShow, Me.mnuExit})
+        Me.cmsTray.Name = "cmsTray"
+        '
+        'mnuShow
+        '
+        Me.mnuShow.Name = "mnuShow"
+        Me.mnuShow.Text = "显示主窗口"
+        '
+        'mnuExit
+        '
+        Me.mnuExit.Name = "mnuExit"
+        Me.mnuExit.Text = "退出"
         '
         'ImageList2
         '

@@ -116,6 +116,7 @@ Public Class frmVisit
                 End With
                 '保存
                 frmCus.daBF.Update(frmCus.dsBF, "visit")
+                SaveVisitTime(txtid.Text, DateTimePicker1.Value, DateTimePicker2.Value)
             Catch exp As Exception
 
             End Try
@@ -166,6 +167,7 @@ Public Class frmVisit
                 frmCus.dsBF.Tables("visit").Rows.Add(rows)
                 '保存
                 frmCus.daBF.Update(frmCus.dsBF, "visit")
+                SaveVisitTime(idstr, DateTimePicker1.Value, DateTimePicker2.Value)
             Catch exp As Exception
 
             End Try

@@ -115,8 +115,9 @@ Public Class frmYYSeek
         If MsgBox("确实要删除此条记录吗?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "询问") = MsgBoxResult.Yes Then
             Try
                 Dim dr2 As DataRow = dsYY.Tables("booking").Rows(DataGridView1.CurrentRow.Index)
+                DeleteVisit(dr2("id"))
                 dr2.Delete()
-                daYY.Update(dsYY, "booking")
+                dsYY.AcceptChanges()
             Catch ex As Exception
 
             End Try

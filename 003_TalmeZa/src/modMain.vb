@@ -41,6 +41,28 @@ Module modMain
     End Sub
 
     ''' <summary>
+    ''' Stores a visit's or booking's date and time, which the grids of frmCus hold only as
+    ''' Format() expressions that no command builder writes back.
+    ''' </summary>
+    Public Sub SaveVisitTime(ByVal id As String, ByVal visitDate As Date, ByVal visitTime As Date)
+        Dim cmd As New OleDbCommand("update visit set cdate=?,ctime=? where id=?", connDB)
+        cmd.Parameters.AddWithValue("?", Format(visitDate, "yyyy-MM-dd"))
+        cmd.Parameters.AddWithValue("?", Format(visitTime, "HH:mm"))
+        cmd.Parameters.AddWithValue("?", id)
+        cmd.ExecuteNonQuery()
+    End Sub
+
+    ''' <summary>
+    ''' Deletes a visit or booking by its id; the search windows' two-table selects leave their
+    ''' command builders nothing to delete with.
+    ''' </summary>
+    Public Sub DeleteVisit(ByVal id As String)
+        Dim cmd As New OleDbCommand("delete from visit where id=?", connDB)
+        cmd.Parameters.AddWithValue("?", id)
+        cmd.ExecuteNonQuery()
+    End Sub
+
+    ''' <summary>
     ''' The form in which passwords are stored: the MD5 digest of the text as hex.
     ''' </summary>
     Public Function zhuan(ByVal text As String) As String
