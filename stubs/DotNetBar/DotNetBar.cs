@@ -161,6 +161,7 @@ namespace DevComponents.DotNetBar
             set { image = value; OnChanged(); }
         }
 
+        // An icon shows at the small-icon size, as toolbars show them.
         public Icon Icon
         {
             get { return icon; }
@@ -393,7 +394,6 @@ namespace DevComponents.DotNetBar
         public eDotNetBarStyle ColorSchemeStyle { get; set; }
         public ItemStyle Style { get; } = new ItemStyle();
 
-        [Browsable(true), EditorBrowsable(EditorBrowsableState.Always)]
         public override string Text
         {
             get { return base.Text; }
@@ -673,7 +673,6 @@ namespace DevComponents.DotNetBar.Controls
         public ElementStyle Style { get; } = new ElementStyle();
         public eTitleImagePosition TitleImagePosition { get; set; }
 
-        [Browsable(true), EditorBrowsable(EditorBrowsableState.Always)]
         public override string Text
         {
             get { return base.Text; }
