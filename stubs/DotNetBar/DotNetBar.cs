@@ -512,12 +512,13 @@ namespace DevComponents.DotNetBar
                 }
         }
 
-        // Shows the page of the checked button, hides the rest, and titles the pane with its text.
+        // Brings the page of the checked button to the front and titles the pane with its text. The
+        // pages stay visible: a grid bound while its page was hidden would make its columns anew
+        // when first shown, losing the program's settings.
         internal void Sync()
         {
             ButtonItem on = Items.OfType<ButtonItem>().FirstOrDefault(b => b.Checked);
-            foreach (Control c in Controls)
-                if (c is NavigationPanePanel page) page.Visible = on != null && page.ParentItem == on;
+            Controls.OfType<NavigationPanePanel>().FirstOrDefault(page => on != null && page.ParentItem == on)?.BringToFront();
             if (on != null) TitlePanel.Text = on.Text;
         }
     }
@@ -571,8 +572,10 @@ namespace DevComponents.DotNetBar
 
         void TabsChanged()
         {
-            for (int i = 0; i < Tabs.Count; i++)
-                if (Tabs[i].AttachedControl != null) Tabs[i].AttachedControl.Visible = i == selectedTabIndex;
+            // Every panel stays visible, the selected one in front: a grid bound while its panel
+            // was hidden would make its columns anew when first shown, losing the program's settings.
+            if (selectedTabIndex >= 0 && selectedTabIndex < Tabs.Count && Tabs[selectedTabIndex].AttachedControl != null)
+                Tabs[selectedTabIndex].AttachedControl.BringToFront();
             Invalidate();
         }
 
