@@ -184,9 +184,9 @@ Public Class frmBooking
 
                     frmCus.daYY.Update(frmCus.dsYY, "booking")
                     If flag = 1 Then
-                        ' Removing by i assumes the grid rows are in the same order as the table
-                        ' rows.
-                        frmCus.DataGridViewYY.Rows.RemoveAt(i)
+                        ' i is the row's index in the booking table: the saved row leaves it, so no
+                        ' delete is left pending for the next update.
+                        frmCus.dsYY.Tables("booking").Rows.RemoveAt(i)
 
                     Else
                         frmBFSeek.DataGridView1.Rows.RemoveAt(i)
