@@ -436,7 +436,7 @@ Partial Public Class frmCus
             Me.daOrder.Fill(dsOrder, "orders")
 
             DataGridViewOrder.DataSource = dsOrder.Tables("orders")
-            DataGridViewOrder.Columns("orderid").HeaderText = "订单号"
+            DataGridViewOrder.Columns("orderID").HeaderText = "订单号"
             DataGridViewOrder.Columns("addtime").HeaderText = "开单日期"
             DataGridViewOrder.Columns("state").HeaderText = "订单状态"
             DataGridViewOrder.Columns("remark").HeaderText = "备注"
