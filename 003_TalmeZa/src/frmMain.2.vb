@@ -291,7 +291,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ExitToolStripButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitToolStripButton.Click
-        Application.Exit()
+        Me.Close()
     End Sub
 
    
