@@ -25,6 +25,9 @@ Public Class frmSetup
             da.SelectCommand = myCommand
             da.Fill(ds, "manager")
 
+            ' Mono's grid makes its columns anew when its handle is made (on showing this tab), which
+            ' would drop the headers and the hidden pass set below; so the handle is made first.
+            Dim gridHandle As IntPtr = DataGridViewManager.Handle
             DataGridViewManager.DataSource = ds.Tables("manager")
             DataGridViewManager.Columns("czy").HeaderText = "帐号"
             ' pass stays in the table but is hidden, so the grid never shows it.
