@@ -93,9 +93,7 @@ Public Class frmReg
 
             Try
                 ' 首先, 测试服务器是否开机.
-                ' The registration server; TALMEZA_REGSERVER names another (the tests name this machine).
-                Dim regServer As String = If(Environment.GetEnvironmentVariable("TALMEZA_REGSERVER"), "www.regserver.example")
-                ipaddress = Dns.GetHostAddresses(regServer)(0).ToString()
+                ipaddress = Dns.GetHostAddresses("www.regserver.example")(0).ToString()
                 If ipaddress.Length < 1 Then
                     MsgBox("在线连接中遇到下列错误:" & Chr(13) & Chr(13) & "没有连接到互连网!", MsgBoxStyle.Critical, "序列号注册向导")
 
@@ -115,7 +113,7 @@ Public Class frmReg
                     strcpuid = CType(item("ProcessorId"), String)
                 Next
                 TextCUPID.Text = strcpuid.ToString
-                Dim mURI As New Uri("http://" & regServer & "/KC/vaildTalmeZa.asp")
+                Dim mURI As New Uri("http://www.regserver.example/KC/vaildTalmeZa.asp")
 
                 '创建一个HTTP请求，指定网址，创建HttpWebRequest实例
                 Dim myHttpWebRequest As HttpWebRequest = CType(HttpWebRequest.Create(mURI), HttpWebRequest)
