@@ -240,14 +240,9 @@ Public Class SystemTests
                    Ui.Click(reg.cmdNext)
                    reg.txtCode.Text = "1-2-3-x"
                    Ui.Click(reg.cmdNext)
-                   ' No registration server is reachable: the check is sent to this machine, where none runs.
+                   ' No registration server is reachable (its name is a reserved one that never resolves).
                    reg.txtCode.Text = "1-2-3-4"
-                   Environment.SetEnvironmentVariable("TALMEZA_REGSERVER", "127.0.0.1")
-                   Try
-                       Ui.Click(reg.cmdNext)
-                   Finally
-                       Environment.SetEnvironmentVariable("TALMEZA_REGSERVER", Nothing)
-                   End Try
+                   Ui.Click(reg.cmdNext)
                    Assert.Equal({"您必须输入我们提供的序列号才能继续!", "输入登记名称才能继续!", "输入的注册号无效,请重新输入!", "输入的注册号无效,请重新输入!",
                                  "在线连接中遇到下列错误:" & Chr(13) & Chr(13) & "没有连接到注册验证服务器!"}, Ui.Messages)
                    Assert.True(reg.cmdNext.Visible)
