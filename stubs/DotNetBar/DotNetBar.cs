@@ -653,6 +653,21 @@ namespace DevComponents.DotNetBar.Controls
     public class DataGridViewX : DataGridView
     {
         public bool SelectAllSignVisible { get; set; } = true;
+
+        // Mono's grid makes its bound columns anew when its handle is made; a grid bound before
+        // that (on a page not yet shown) keeps the headers, widths and hidden columns set for it.
+        protected override void OnHandleCreated(EventArgs e)
+        {
+            var kept = Columns.Cast<DataGridViewColumn>().ToList();
+            base.OnHandleCreated(e);
+            foreach (DataGridViewColumn old in kept)
+                if (Columns.Contains(old.Name) && Columns[old.Name] != old)
+                {
+                    Columns[old.Name].HeaderText = old.HeaderText;
+                    Columns[old.Name].Visible = old.Visible;
+                    Columns[old.Name].Width = old.Width;
+                }
+        }
     }
 
     public class TextBoxX : TextBox
