@@ -42,9 +42,9 @@ Public Class frmSaleSeek
             daOrder.SelectCommand = cmdOrder
             daOrder.Fill(dsOrder, "orders")
             DataGridViewOrder.DataSource = dsOrder.Tables("orders")
-            ' These names must match the select list; a missing column throws and ends in the
-            ' message below.
-            DataGridViewOrder.Columns("orderid").HeaderText = "订单号"
+            ' These names must match the result's columns, spelt as the table declares them (Mono
+            ' compares them case-sensitively); a missing column throws and ends in the message below.
+            DataGridViewOrder.Columns("orderID").HeaderText = "订单号"
             DataGridViewOrder.Columns("addtime").HeaderText = "开单日期"
             DataGridViewOrder.Columns("linkman").HeaderText = "客户"
             DataGridViewOrder.Columns("state").HeaderText = "订单状态"
