@@ -64,6 +64,9 @@ Public Class frmSaleSeek
             Try
                 Dim dr As DataRow
                 dr = CType(DataGridViewOrder.CurrentRow.DataBoundItem, DataRowView).Row
+                Dim cmdLines As New OleDbCommand("delete from orderdetail where orderID=?", connDB)
+                cmdLines.Parameters.AddWithValue("@orderID", dr("orderID"))
+                cmdLines.ExecuteNonQuery()
                 ' Delete only marks the row; Update then sends the generated DELETE for it.
                 dr.Delete()
                 daOrder.Update(dsOrder, "orders")
