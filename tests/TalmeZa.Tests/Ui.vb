@@ -81,16 +81,30 @@ Public Module Ui
         flag = 0
     End Sub
 
+    ''' <summary>The dialogs whose OnDialog is running; they are left alone meanwhile.</summary>
+    Private ReadOnly handling As New List(Of Form)
+
     Private Sub AnswerModals(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not f.Modal OrElse Not f.Visible Then Continue For
+            If Not f.Modal OrElse Not f.Visible OrElse handling.Contains(f) Then Continue For
             If msgText.DeclaringType.IsInstanceOfType(f) Then
                 Messages.Add(CStr(msgText.GetValue(f)))
                 f.DialogResult = CType(Answer, DialogResult)
             ElseIf OnDialog IsNot Nothing Then
                 Dim act As Action(Of Form) = OnDialog
                 OnDialog = Nothing
-                act(f)
+                ' A timer does not tick again while its handler runs, so the message boxes the
+                ' dialog opens meanwhile are answered by another one.
+                handling.Add(f)
+                Using nested As New System.Windows.Forms.Timer With {.Interval = 50}
+                    AddHandler nested.Tick, AddressOf AnswerModals
+                    nested.Start()
+                    Try
+                        act(f)
+                    Finally
+                        handling.Remove(f)
+                    End Try
+                End Using
                 If f.Visible Then f.Close()
             Else
                 f.Close()
