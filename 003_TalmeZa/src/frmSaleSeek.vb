@@ -42,9 +42,9 @@ Public Class frmSaleSeek
             daOrder.SelectCommand = cmdOrder
             daOrder.Fill(dsOrder, "orders")
             DataGridViewOrder.DataSource = dsOrder.Tables("orders")
-            ' These names must match the select list; a missing column throws and ends in the
-            ' message below.
-            DataGridViewOrder.Columns("orderid").HeaderText = "订单号"
+            ' These names must match the result's columns, spelt as the table declares them (Mono
+            ' compares them case-sensitively); a missing column throws and ends in the message below.
+            DataGridViewOrder.Columns("orderID").HeaderText = "订单号"
             DataGridViewOrder.Columns("addtime").HeaderText = "开单日期"
             DataGridViewOrder.Columns("linkman").HeaderText = "客户"
             DataGridViewOrder.Columns("state").HeaderText = "订单状态"
@@ -64,6 +64,9 @@ Public Class frmSaleSeek
             Try
                 Dim dr As DataRow
                 dr = CType(DataGridViewOrder.CurrentRow.DataBoundItem, DataRowView).Row
+                Dim cmdLines As New OleDbCommand("delete from orderdetail where orderID=?", connDB)
+                cmdLines.Parameters.AddWithValue("@orderID", dr("orderID"))
+                cmdLines.ExecuteNonQuery()
                 ' Delete only marks the row; Update then sends the generated DELETE for it.
                 dr.Delete()
                 daOrder.Update(dsOrder, "orders")
