@@ -13,6 +13,9 @@ Public Class frmBFSeek
             dsBF.Reset()
             daBF.SelectCommand = cmd
             daBF.Fill(dsBF, "visit")
+            ' Mono's grid makes its columns anew when its handle is made, which would undo the
+            ' settings below: the handle is made first.
+            Dim gridHandle As IntPtr = DataGridView1.Handle
             DataGridView1.DataSource = dsBF.Tables("visit")
             ' These names are the aliases in the select text; a query lacking any of them throws
             ' and ends in the error message below.

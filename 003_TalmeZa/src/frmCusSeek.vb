@@ -24,6 +24,9 @@ Public Class frmCusSeek
             ds.Reset()
             oleDa.SelectCommand = oleCmd
             oleDa.Fill(ds, "customer")
+            ' Mono's grid makes its columns anew when its handle is made, which would undo the
+            ' settings below: the handle is made first.
+            Dim gridHandle As IntPtr = DataGridView1.Handle
             DataGridView1.DataSource = ds.Tables("customer")
             ' Headers are found by column name, so the select list must keep these six names; a
             ' missing one throws and shows the binding error.

@@ -34,6 +34,9 @@ Public Class frmEmailSeek
             adp.SelectCommand = cmd
             adp.Fill(ds, "Email")
 
+            ' Mono's grid makes its columns anew when its handle is made, which would undo the
+            ' settings below: the handle is made first.
+            Dim gridHandle As IntPtr = DataGridViewEmailList.Handle
             With DataGridViewEmailList
                 .DataSource = ds.Tables("Email")
                 '增加"选择"列

@@ -41,6 +41,9 @@ Public Class frmSaleSeek
             dsOrder.Reset()
             daOrder.SelectCommand = cmdOrder
             daOrder.Fill(dsOrder, "orders")
+            ' Mono's grid makes its columns anew when its handle is made, which would undo the
+            ' settings below: the handle is made first.
+            Dim gridHandle As IntPtr = DataGridViewOrder.Handle
             DataGridViewOrder.DataSource = dsOrder.Tables("orders")
             ' These names must match the result's columns, spelt as the table declares them (Mono
             ' compares them case-sensitively); a missing column throws and ends in the message below.

@@ -19,6 +19,9 @@ Public Class frmYYSeek
             dsYY.Reset()
             daYY.SelectCommand = Comm1
             daYY.Fill(dsYY, "booking")
+            ' Mono's grid makes its columns anew when its handle is made, which would undo the
+            ' settings below: the handle is made first.
+            Dim gridHandle As IntPtr = DataGridView1.Handle
             DataGridView1.DataSource = dsYY.Tables("booking")
             ' These names must match the select aliases; a missing one throws and shows the
             ' binding error.
