@@ -59,9 +59,7 @@ Partial Public Class frmCus
         txtCusName.Text = dsCus.Tables(0).Rows(l).Item(1).ToString
         comCusClevel.Text = dsCus.Tables(0).Rows(l).Item(2).ToString
         cmbCusSex.Text = dsCus.Tables(0).Rows(l).Item(3).ToString
-        ' Only the year and month of the stored birthday are kept; the day is always shown as 1.
-        ' Saving writes the picker value back, so the stored day becomes 1 after any save.
-        dtpCusBirthday.Value = New Date(Year(dsCus.Tables(0).Rows(l).Item(4)), Month(dsCus.Tables(0).Rows(l).Item(4)), 1)
+        dtpCusBirthday.Value = New Date(Year(dsCus.Tables(0).Rows(l).Item(4)), Month(dsCus.Tables(0).Rows(l).Item(4)), DateAndTime.Day(dsCus.Tables(0).Rows(l).Item(4)))
         txtzhengjian.Text = dsCus.Tables(0).Rows(l).Item(5).ToString
         cmbCusZJ.Text = dsCus.Tables(0).Rows(l).Item(6).ToString
         ' isbirthday is read as a Boolean. The two radio buttons always hold opposite values.
