@@ -16,4 +16,18 @@ Public Class LoginTests
                    Assert.Equal("登录系统", Scalar("select msg from managerlog where userID='Admin'"))
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub LoginRefusesNoOperatorAndAnUnknownOne()
+        Ui.Run(Sub()
+                   Dim login = Forms.frmLogin
+                   login.Show()
+                   Ui.Click(login.Button1)
+                   login.ComboBox1.Text = "nobody"
+                   login.txtPass.Text = "admin"
+                   Ui.Click(login.Button1)
+                   Assert.Equal({"请选择登陆用户！", "密码错误！"}, Ui.Messages)
+                   Assert.Equal(0L, Scalar("select count(*) from managerlog"))
+               End Sub)
+    End Sub
 End Class
