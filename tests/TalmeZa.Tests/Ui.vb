@@ -72,7 +72,7 @@ Public Module Ui
         connDB = Nothing
         ' The test host lives elsewhere, so Application.StartupPath is not this folder: the
         ' connection GetConn opens points at the database beside the tests instead.
-        Dim db As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DataBase", "talmeZa.mdb")
+        Dim db As String = Path.Combine(Path.GetDirectoryName(GetType(Ui).Assembly.Location), "DataBase", "talmeZa.mdb")
         File.Delete(db)
         connDB = Activator.CreateInstance(GetType(modMain).Assembly.GetType("System.Data.OleDb.OleDbConnection"), "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & db)
         GetConn()
