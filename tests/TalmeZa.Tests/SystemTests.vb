@@ -265,7 +265,7 @@ Public Class SystemTests
                                      Assert.False(f.Visible)
                                  End Sub
                    Ui.Click(m.关于ToolStripMenuItem)
-                   Assert.Equal({m.Text, "版本：" & Reflection.Assembly.GetEntryAssembly().GetName().Version.ToString, "注册用户：未注册"}, shown)
+                   Assert.Equal({m.Text, "版本：" & My.Application.Info.Version.ToString, "注册用户：未注册"}, shown)
                End Sub)
     End Sub
 
