@@ -43,9 +43,16 @@ Public Module Ui
 
     Private Sub StartUiThread()
         Dim ready As New ManualResetEvent(False)
+        Dim failure As Exception = Nothing
         Dim t As New Thread(Sub()
-                                host = New Control()
-                                host.CreateControl()
+                                Try
+                                    host = New Control()
+                                    host.CreateControl()
+                                Catch ex As Exception
+                                    failure = ex
+                                    ready.Set()
+                                    Return
+                                End Try
                                 Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
                                 AddHandler timer.Tick, AddressOf AnswerModals
                                 timer.Start()
@@ -58,6 +65,10 @@ Public Module Ui
         t.IsBackground = True
         t.Start()
         ready.WaitOne()
+        If failure IsNot Nothing Then
+            host = Nothing
+            Throw New Exception("The UI thread did not start: " & failure.ToString(), failure)
+        End If
     End Sub
 
     ''' <summary>Closes the forms of the last test, starts from a new database, logs in as Admin.</summary>
