@@ -121,8 +121,8 @@ Public Class frmBookingA
                 da = New OleDb.OleDbCommand(cmdUp, connDB)
                 da.Parameters.AddWithValue("id", txtid.Text)
                 da.ExecuteNonQuery()
-                '从预约datagrid中删除刚处理的记录
-                frmYYSeek.DataGridView1.Rows.RemoveAt(i)
+                '从预约表中删除刚处理的记录，datagrid随之更新
+                frmYYSeek.dsYY.Tables("booking").Rows.RemoveAt(i)
                 Me.Close()
 
             Catch ex As Exception

@@ -130,19 +130,17 @@ Public Class SearchTests
                    Ui.OnDialog = Sub(d) rows = Report(d).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("id"))).ToArray()
                    Ui.Click(f.全部客户拜访的报表ToolStripMenuItem)
                    Assert.Equal({"L1", "L2"}, rows)
-                   ' Turned into a visit: it leaves the bookings and shows among the visits.
+                   ' Turned into a visit while both bookings are listed: only it leaves the grid,
+                   ' and 删除 then takes the booking still shown.
+                   f.ToolStripTextBox1.Text = ""
+                   Ui.Click(f.ToolStripButton3)
                    f.DataGridView1.CurrentCell = f.DataGridView1.Rows(0).Cells("title")
                    Ui.OnDialog = Sub(d) Ui.Click(DirectCast(d, frmBookingA).ButtonX1)
                    Ui.Click(f.ToolStripButton1)
-                   Assert.Equal(1L, Scalar("select ctype from visit where id='L1'"))
-                   Assert.Empty(Col(f.DataGridView1, "id"))
-                   f.ToolStripTextBox1.Text = ""
-                   Ui.Click(f.ToolStripButton3)
                    Assert.Equal({"L2"}, Col(f.DataGridView1, "id"))
                    Ui.Click(f.ToolStripButton2)
-                   Ui.Click(f.ToolStripButton3)
                    Assert.Empty(Col(f.DataGridView1, "id"))
-                   Assert.Equal(0L, Scalar("select count(*) from visit where id='L2'"))
+                   Assert.Equal("L1|1", Scalar("select group_concat(id||'|'||ctype) from visit where id<>'L3'"))
                    Assert.Equal({"你确定已经完成预约过程并将其转化为正式会面记录吗！", "确实要删除此条记录吗?"}, Ui.Messages)
                End Sub)
     End Sub
