@@ -85,12 +85,12 @@ Public Class frmBFSeek
         If MsgBox("确实要删除此条记录吗?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "询问") = MsgBoxResult.Yes Then
             Try
                 Dim drDel As DataRow
-                drDel = dsBF.Tables("visit").Rows(DataGridView1.CurrentRow.Index)
+                drDel = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
                 DeleteVisit(drDel("id"))
                 drDel.Delete()
                 dsBF.AcceptChanges()
             Catch ex As Exception
-
+                MsgBox(ex.Message)
             End Try
         End If
     End Sub

@@ -117,12 +117,12 @@ Public Class frmYYSeek
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         If MsgBox("确实要删除此条记录吗?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "询问") = MsgBoxResult.Yes Then
             Try
-                Dim dr2 As DataRow = dsYY.Tables("booking").Rows(DataGridView1.CurrentRow.Index)
+                Dim dr2 As DataRow = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
                 DeleteVisit(dr2("id"))
                 dr2.Delete()
                 dsYY.AcceptChanges()
             Catch ex As Exception
-
+                MsgBox(ex.Message)
             End Try
         End If
     End Sub
