@@ -155,12 +155,13 @@ Public Class frmSetup
             Dim dr As DataRow
             If MsgBox("确实要删除此条记录吗?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "询问") = MsgBoxResult.Yes Then
                 Try
-                    ' This assumes the grid's row position equals the row index in the DataTable.
-                    dr = ds.Tables("manager").Rows(DataGridViewManager.CurrentRow.Index)
+                    dr = CType(DataGridViewManager.CurrentRow.DataBoundItem, DataRowView).Row
                     dr.Delete()
-                    ' Any exception is discarded, so a failed delete shows no message.
                     da.Update(ds, "manager")
                 Catch ex As Exception
+                    ' A failed delete leaves the grid as the database has it.
+                    ds.Tables("manager").RejectChanges()
+                    MsgBox(ex.Message)
                 End Try
             End If
         End If
