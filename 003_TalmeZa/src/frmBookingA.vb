@@ -32,9 +32,10 @@ Public Class frmBookingA
 
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                ' The form stays open with the edit, to be saved again or left.
+                Exit Sub
             End Try
         End If
-        ' This runs even after an error message, so an unsaved edit is dropped.
         Me.Close()
 
     End Sub
@@ -63,10 +64,10 @@ Public Class frmBookingA
         Try
             txtid.Text = frmYYSeek.dsYY.Tables(0).Rows(i).Item(0).ToString
 
-            Dim d1 As Date = frmYYSeek.dsYY.Tables(0).Rows(i).Item(1)
-            Dim d2 As Date = frmYYSeek.dsYY.Tables(0).Rows(i).Item(2)
+            Dim d1 As Date = IIf(IsDBNull(frmYYSeek.dsYY.Tables(0).Rows(i).Item(1)), Now, frmYYSeek.dsYY.Tables(0).Rows(i).Item(1))
+            Dim d2 As Date = IIf(IsDBNull(frmYYSeek.dsYY.Tables(0).Rows(i).Item(2)), Now, frmYYSeek.dsYY.Tables(0).Rows(i).Item(2))
             ' Both pickers get one combined value: the date from column 1 and the hour and minute
-            ' from column 2, with seconds zeroed.
+            ' from column 2, with seconds zeroed; an empty date or time takes the current one.
             DateTimePicker1.Value = New Date(d1.Year, d1.Month, d1.Day, d2.Hour, d2.Minute, 0)
             DateTimePicker2.Value = New Date(d1.Year, d1.Month, d1.Day, d2.Hour, d2.Minute, 0)
             txtTitle.Text = frmYYSeek.dsYY.Tables(0).Rows(i).Item(3).ToString
