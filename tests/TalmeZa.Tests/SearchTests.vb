@@ -87,12 +87,23 @@ Public Class SearchTests
                    Ui.OnDialog = Sub(d) rows = Report(d).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("id"))).ToArray()
                    Ui.Click(f.全部客户拜访的报表ToolStripMenuItem)
                    Assert.Equal({"L1", "L2"}, rows)
-                   ' Deleted in the grid and in the database: a reload does not bring it back.
+                   ' A delete the database refuses is said, and the visit stays listed.
                    f.ToolStripTextBox1.Text = ""
                    Ui.Click(f.ToolStripButton1)
+                   Scalar("create trigger t before delete on visit begin select raise(abort,'locked'); end")
                    f.DataGridView1.CurrentCell = f.DataGridView1.Rows(0).Cells("title")
                    Ui.Click(f.ToolStripButton2)
-                   Assert.Equal({"确实要删除此条记录吗?"}, Ui.Messages)
+                   Assert.Equal({"L1", "L2"}, Col(f.DataGridView1, "id"))
+                   Scalar("drop trigger t")
+                   ' Sorted by date, the selected line's visit is deleted in the grid and in the
+                   ' database: a reload does not bring it back.
+                   f.DataGridView1.Sort(f.DataGridView1.Columns("mdate"), System.ComponentModel.ListSortDirection.Ascending)
+                   f.DataGridView1.CurrentCell = f.DataGridView1.Rows(1).Cells("title")
+                   Assert.Equal("L1", f.DataGridView1.CurrentRow.Cells("id").Value)
+                   Ui.Click(f.ToolStripButton2)
+                   Assert.Equal(3, Ui.Messages.Count)
+                   Assert.Contains("locked", Ui.Messages(1))
+                   Assert.Equal({"确实要删除此条记录吗?", "确实要删除此条记录吗?"}, {Ui.Messages(0), Ui.Messages(2)})
                    Ui.Click(f.ToolStripButton1)
                    Assert.Equal({"L2"}, Col(f.DataGridView1, "id"))
                    Assert.Equal(2L, Scalar("select count(*) from visit"))
@@ -110,6 +121,13 @@ Public Class SearchTests
                    Ui.Click(Forms.frmMain.BookToolStripButton)
                    Dim f = Forms.frmYYSeek
                    Assert.Equal({"L1", "L2"}, Col(f.DataGridView1, "id"))
+                   ' A booking without a time still shows its fields, so saving it keeps them.
+                   Scalar("update visit set ctime=null where id='L1'")
+                   Ui.Click(f.ToolStripButton3)
+                   f.DataGridView1.CurrentCell = f.DataGridView1.Rows(0).Cells("title")
+                   Ui.OnDialog = Sub(d) Ui.Click(DirectCast(d, frmBookingA).ButtonXsave)
+                   Ui.Click(f.ToolStripButton1)
+                   Assert.Equal("签约|电话|2024-03-05 00:00:00", Scalar("select title||'|'||cmethod||'|'||cdate from visit where id='L1'"))
                    f.DataGridView1.CurrentCell = f.DataGridView1.Rows(1).Cells("title")
                    Ui.OnDialog = Sub(d)
                                      Dim b = DirectCast(d, frmBookingA)
@@ -138,10 +156,23 @@ Public Class SearchTests
                    Ui.OnDialog = Sub(d) Ui.Click(DirectCast(d, frmBookingA).ButtonX1)
                    Ui.Click(f.ToolStripButton1)
                    Assert.Equal({"L2"}, Col(f.DataGridView1, "id"))
+                   ' A delete the database refuses is said, and the booking stays listed.
+                   Scalar("create trigger t before delete on visit begin select raise(abort,'locked'); end")
                    Ui.Click(f.ToolStripButton2)
-                   Assert.Empty(Col(f.DataGridView1, "id"))
-                   Assert.Equal("L1|1", Scalar("select group_concat(id||'|'||ctype) from visit where id<>'L3'"))
-                   Assert.Equal({"你确定已经完成预约过程并将其转化为正式会面记录吗！", "确实要删除此条记录吗?"}, Ui.Messages)
+                   Assert.Equal({"L2"}, Col(f.DataGridView1, "id"))
+                   Scalar("drop trigger t")
+                   ' Sorted by date, 删除 takes the booking of the selected line.
+                   AddVisit("L4", "培训", 0, "2024-03-04 10:00:00")
+                   Ui.Click(f.ToolStripButton3)
+                   f.DataGridView1.Sort(f.DataGridView1.Columns("mdate"), System.ComponentModel.ListSortDirection.Ascending)
+                   f.DataGridView1.CurrentCell = f.DataGridView1.Rows(1).Cells("title")
+                   Assert.Equal("L2", f.DataGridView1.CurrentRow.Cells("id").Value)
+                   Ui.Click(f.ToolStripButton2)
+                   Assert.Equal({"L4"}, Col(f.DataGridView1, "id"))
+                   Assert.Equal("L1|1,L4|0", Scalar("select group_concat(id||'|'||ctype) from visit where id<>'L3'"))
+                   Assert.Equal(4, Ui.Messages.Count)
+                   Assert.Contains("locked", Ui.Messages(2))
+                   Assert.Equal({"你确定已经完成预约过程并将其转化为正式会面记录吗！", "确实要删除此条记录吗?", "确实要删除此条记录吗?"}, {Ui.Messages(0), Ui.Messages(1), Ui.Messages(3)})
                End Sub)
     End Sub
 

@@ -54,15 +54,27 @@ Public Class SystemTests
                                  End Sub
                    Ui.Click(st.ToolStripButton1)
                    Assert.Equal("李四", Scalar("select uname from manager where czy='op1'"))
+                   ' A delete the database refuses is said, and the operator stays listed.
+                   Scalar("create trigger t before delete on manager begin select raise(abort,'locked'); end")
+                   Ui.Click(st.ToolStripButton4)
+                   Assert.Equal({"Admin", "op1"}, st.DataGridViewManager.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("czy").Value)))
+                   Scalar("drop trigger t")
+                   ' Sorted by account, descending, the selected line's operator is deleted.
+                   st.DataGridViewManager.Sort(st.DataGridViewManager.Columns("czy"), ListSortDirection.Descending)
+                   st.DataGridViewManager.CurrentCell = st.DataGridViewManager.Rows(0).Cells(0)
+                   Assert.Equal("op1", st.DataGridViewManager.CurrentRow.Cells("czy").Value)
                    Ui.Click(st.ToolStripButton4)
                    Assert.Equal(0L, Scalar("select count(*) from manager where czy='op1'"))
+                   Assert.Equal(1L, Scalar("select count(*) from manager where czy='Admin'"))
 
                    st.lbxVIP.SelectedIndex = 1
                    Ui.Click(st.Button5)
                    Ui.Click(st.Button1)
                    Assert.Equal("金牌客户", Scalar("select group_concat(txt) from cvip"))
                    Assert.Equal("020-88881234", MyDES.Decrypt(Scalar("select 联系电话 from company where id=1"), strKey))
-                   Assert.Equal({"确实要删除此条记录吗?"}, Ui.Messages)
+                   Assert.Equal(3, Ui.Messages.Count)
+                   Assert.Contains("locked", Ui.Messages(1))
+                   Assert.Equal({"确实要删除此条记录吗?", "确实要删除此条记录吗?"}, {Ui.Messages(0), Ui.Messages(2)})
                End Sub)
     End Sub
 
