@@ -17,7 +17,10 @@ Public Class frmBooking
                 frmCus.daYY.Update(frmCus.dsYY, "booking")
                 SaveVisitTime(txtid.Text, DateTimePicker1.Value, DateTimePicker2.Value)
             Catch ex As Exception
-
+                ' A failed save leaves the grid as the database has it, and the form open.
+                frmCus.dsYY.Tables("booking").RejectChanges()
+                MsgBox(ex.ToString)
+                Exit Sub
             End Try
         ElseIf Trim(frmCus.txtCusID.Text) <> "" And flag = 0 Then
             Dim maxid As Object
@@ -82,11 +85,13 @@ Public Class frmBooking
                 SaveVisitTime(id, DateTimePicker1.Value, DateTimePicker2.Value)
 
             Catch ex As Exception
+                frmCus.dsYY.Tables("booking").RejectChanges()
                 MsgBox(ex.ToString)
+                Exit Sub
             End Try
 
         End If
-        ' The form closes whether or not the save succeeded.
+        ' The form closes after every path but a save that failed.
         Me.Close()
 
     End Sub
@@ -195,6 +200,8 @@ Public Class frmBooking
 
                     Me.Close()
                 Catch ex As Exception
+                    frmCus.dsYY.Tables("booking").RejectChanges()
+                    MsgBox(ex.ToString)
                 End Try
             End If
 

@@ -180,9 +180,12 @@ Public Class frmLXR
                     .Item("remark") = txtRemark.Text
                     .EndEdit()
                 End With
-                ' Update failures on this path are swallowed with no message, unlike the add path.
                 frmCus.daLxr.Update(frmCus.dsLxr, "linkman")
             Catch ex As Exception
+                ' A failed save leaves the grid as the database has it, and the form open.
+                frmCus.dsLxr.Tables("linkman").RejectChanges()
+                MsgBox(ex.ToString)
+                Exit Sub
             End Try
         ElseIf Trim(frmCus.txtCusID.Text) <> "" And flag = 0 Then
             Try
@@ -234,12 +237,14 @@ Public Class frmLXR
                 frmCus.daLxr.Update(frmCus.dsLxr, "linkman")
 
             Catch ex As Exception
+                frmCus.dsLxr.Tables("linkman").RejectChanges()
                 MsgBox(ex.ToString)
+                Exit Sub
             End Try
 
         End If
         ' Both exit buttons and FormClosed turn off the grid's new-row line in frmCus. The form
-        ' closes even when nothing was saved.
+        ' closes even when nothing was saved, but stays open after a save that failed.
         frmCus.DataGridViewLXR.AllowUserToAddRows = False
         Me.Close()
     End Sub

@@ -118,7 +118,10 @@ Public Class frmVisit
                 frmCus.daBF.Update(frmCus.dsBF, "visit")
                 SaveVisitTime(txtid.Text, DateTimePicker1.Value, DateTimePicker2.Value)
             Catch exp As Exception
-
+                ' A failed save leaves the grid as the database has it, and the form open.
+                frmCus.dsBF.Tables("visit").RejectChanges()
+                MsgBox(exp.Message)
+                Exit Sub
             End Try
         ElseIf Trim(frmCus.txtCusID.Text) <> "" And flag = 0 Then
             Try
@@ -169,10 +172,12 @@ Public Class frmVisit
                 frmCus.daBF.Update(frmCus.dsBF, "visit")
                 SaveVisitTime(idstr, DateTimePicker1.Value, DateTimePicker2.Value)
             Catch exp As Exception
-
+                frmCus.dsBF.Tables("visit").RejectChanges()
+                MsgBox(exp.Message)
+                Exit Sub
             End Try
         End If
-        ' The form closes after every path, including a save that threw.
+        ' The form closes after every path but a save that threw.
         Me.Close()
     End Sub
 

@@ -122,7 +122,12 @@ Public Class frmVisitA
                 MyCommand.Parameters.AddWithValue("@content", txtContent.Text)
                 MyCommand.Parameters.AddWithValue("@id", txtid.Text)
                 MyCommand.ExecuteNonQuery()
+                mydr.AcceptChanges()
             Catch ex As Exception
+                ' A failed save leaves the grid as the database has it, and the form open.
+                frmBFSeek.dsBF.Tables("visit").RejectChanges()
+                MsgBox(ex.Message)
+                Exit Sub
             End Try
         End If
         Me.Close()

@@ -112,6 +112,26 @@ Public Class CustomerTabTests
                    Assert.Equal("李四", Scalar("select group_concat(linkname) from linkman"))
                    Assert.Equal({"李四"}, Col(cus.DataGridViewLXR, "linkname"))
                    Assert.Equal({Del}, Ui.Messages)
+                   ' An edit and an add the database refuses are reported, keep the form open and
+                   ' leave the grid as stored.
+                   Scalar("create trigger lock_upd before update on linkman begin select raise(abort,'locked'); end")
+                   Scalar("create trigger lock_ins before insert on linkman begin select raise(abort,'locked'); end")
+                   Dim open As New List(Of Boolean)
+                   Pick(cus.DataGridViewLXR, 0)
+                   For Each item In {cus.ToolStripMenuItemLXREdit, cus.ToolStripMenuItemLXRAdd}
+                       Ui.OnDialog = Sub(f)
+                                         Dim d = DirectCast(f, TalmeZa.frmLXR)
+                                         d.txtName.Text = "赵六"
+                                         Ui.Click(d.ButtonXsave)
+                                         open.Add(d.Visible)
+                                     End Sub
+                       Ui.Click(item)
+                   Next
+                   Assert.Equal({True, True}, open)
+                   Assert.Equal(3, Ui.Messages.Count)
+                   Assert.All(Ui.Messages.Skip(1), Sub(m) Assert.Contains("locked", m))
+                   Assert.Equal({"李四"}, Col(cus.DataGridViewLXR, "linkname"))
+                   Assert.Equal("李四", Scalar("select group_concat(linkname) from linkman"))
                End Sub)
     End Sub
 
@@ -142,6 +162,26 @@ Public Class CustomerTabTests
                    Ui.Click(cus.delBFToolStripMenuItem)
                    Assert.Equal("首访改 2024-03-05 00:00:00 1899-12-30 11:40:00 1", Scalar("select group_concat(title||' '||cdate||' '||ctime||' '||ctype) from visit"))
                    Assert.Equal({Del}, Ui.Messages)
+                   ' An edit and an add the database refuses are reported, keep the form open and
+                   ' leave the grid as stored.
+                   Scalar("create trigger lock_upd before update on visit begin select raise(abort,'locked'); end")
+                   Scalar("create trigger lock_ins before insert on visit begin select raise(abort,'locked'); end")
+                   Dim open As New List(Of Boolean)
+                   Pick(cus.DataGridViewBF, 0)
+                   For Each item In {cus.editBFToolStripMenuItem, cus.addBFToolStripMenuItem}
+                       Ui.OnDialog = Sub(f)
+                                         Dim d = DirectCast(f, TalmeZa.frmVisit)
+                                         d.txtTitle.Text = "三访"
+                                         Ui.Click(d.ButtonXsave)
+                                         open.Add(d.Visible)
+                                     End Sub
+                       Ui.Click(item)
+                   Next
+                   Assert.Equal({True, True}, open)
+                   Assert.Equal(3, Ui.Messages.Count)
+                   Assert.All(Ui.Messages.Skip(1), Sub(m) Assert.Contains("locked", m))
+                   Assert.Equal({"首访改"}, Col(cus.DataGridViewBF, "title"))
+                   Assert.Equal("首访改", Scalar("select group_concat(title) from visit"))
                End Sub)
     End Sub
 
@@ -166,6 +206,27 @@ Public Class CustomerTabTests
                    Ui.Raise(cus, "frmCus_Activated")
                    Assert.Equal({"送货 2024-04-02 08:05"}, cus.DataGridViewBF.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("title").Value & " " & r.Cells("mdate").Value & " " & r.Cells("mtime").Value).ToArray())
                    Assert.Equal({"你确定已经完成预约过程并将其转化为正式会面记录吗！", Del}, Ui.Messages)
+                   ' An edit and an add the database refuses are reported, keep the form open and
+                   ' leave the grid as stored.
+                   Booking(cus.addYYToolStripMenuItem, "复约", #4/5/2024 9:00:00 AM#)
+                   Scalar("create trigger lock_upd before update on visit begin select raise(abort,'locked'); end")
+                   Scalar("create trigger lock_ins before insert on visit begin select raise(abort,'locked'); end")
+                   Dim open As New List(Of Boolean)
+                   Pick(cus.DataGridViewYY, 0)
+                   For Each item In {cus.editYYToolStripMenuItem, cus.addYYToolStripMenuItem}
+                       Ui.OnDialog = Sub(f)
+                                         Dim d = DirectCast(f, TalmeZa.frmBooking)
+                                         d.txtTitle.Text = "改约"
+                                         Ui.Click(d.ButtonXsave)
+                                         open.Add(d.Visible)
+                                     End Sub
+                       Ui.Click(item)
+                   Next
+                   Assert.Equal({True, True}, open)
+                   Assert.Equal(4, Ui.Messages.Count)
+                   Assert.All(Ui.Messages.Skip(2), Sub(m) Assert.Contains("locked", m))
+                   Assert.Equal({"复约"}, Col(cus.DataGridViewYY, "title"))
+                   Assert.Equal("复约", Scalar("select group_concat(title) from visit where ctype=0"))
                End Sub)
     End Sub
 

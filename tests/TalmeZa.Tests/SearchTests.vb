@@ -96,6 +96,23 @@ Public Class SearchTests
                    Ui.Click(f.ToolStripButton1)
                    Assert.Equal({"L2"}, Col(f.DataGridView1, "id"))
                    Assert.Equal(2L, Scalar("select count(*) from visit"))
+                   ' An edit the database refuses is reported, keeps the form open and leaves the
+                   ' grid as stored.
+                   Scalar("create trigger lock_upd before update on visit begin select raise(abort,'locked'); end")
+                   f.DataGridView1.CurrentCell = f.DataGridView1.Rows(0).Cells("title")
+                   Dim open As Boolean
+                   Ui.OnDialog = Sub(d)
+                                     Dim v = DirectCast(d, frmVisitA)
+                                     v.txtTitle.Text = "回访二"
+                                     Ui.Click(v.ButtonXsave)
+                                     open = v.Visible
+                                 End Sub
+                   Ui.Click(f.ToolStripButton3)
+                   Assert.True(open)
+                   Assert.Equal(2, Ui.Messages.Count)
+                   Assert.Contains("locked", Ui.Messages(1))
+                   Assert.Equal({"回访"}, Col(f.DataGridView1, "title"))
+                   Assert.Equal("回访", Scalar("select title from visit where id='L2'"))
                End Sub)
     End Sub
 
