@@ -194,7 +194,7 @@ Public Class frmBooking
                         frmCus.dsYY.Tables("booking").Rows.RemoveAt(i)
 
                     Else
-                        frmBFSeek.DataGridView1.Rows.RemoveAt(i)
+                        frmBFSeek.DataGridView1.Rows.RemoveAt(frmBFSeek.DataGridView1.CurrentCell.RowIndex)
 
                     End If
 
