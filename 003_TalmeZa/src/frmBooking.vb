@@ -31,9 +31,9 @@ Public Class frmBooking
 
                 Dim MyCmd As New System.Data.OleDb.OleDbCommand '定义command控件
                 MyCmd.Connection = connDB '连接数据连接
-                ' Takes the largest last-four-character suffix over all visit ids, compared as
-                ' text, so every suffix is expected to be four digits.
-                MyCmd.CommandText = "select  max(right(id,4)) from visit" '创建sql 命令 取出最大的编号
+                ' Takes the largest counter after the date part over all visit ids, compared as a
+                ' number, so it keeps counting past 9999.
+                MyCmd.CommandText = "select  max(val(mid(id,8))) from visit" '创建sql 命令 取出最大的编号
                 maxid = MyCmd.ExecuteScalar
 
                 ' An empty visit table gives DBNull, so numbering starts at 1001.

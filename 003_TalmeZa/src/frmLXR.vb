@@ -193,9 +193,9 @@ Public Class frmLXR
                 Dim dqID As Long
                 Dim cmdID As New OleDbCommand
                 cmdID.Connection = connDB
-                ' The counter comes from the last four characters of every existing id, so it runs
+                ' The counter is the number after the date part of every existing id, so it runs
                 ' across all customers and days and does not restart each day.
-                cmdID.CommandText = "select max(right(id,4)) from linkman"
+                cmdID.CommandText = "select max(val(mid(id,8))) from linkman"
                 ID = cmdID.ExecuteScalar
                 If ID Is DBNull.Value Then
                     ' An empty linkman table gives DBNull, so numbering starts at 1001.

@@ -127,9 +127,9 @@ Public Class frmVisit
             Try
                 Dim cmd As New OleDb.OleDbCommand
                 cmd.Connection = connDB
-                ' Takes the highest last four characters over every row of visit, not just this
-                ' customer's, so the counter runs across all customers.
-                cmd.CommandText = "select max(right(id,4)) from visit"
+                ' Takes the highest counter after the date part over every row of visit, not just
+                ' this customer's, so the counter runs across all customers.
+                cmd.CommandText = "select max(val(mid(id,8))) from visit"
                 Dim maxid As Object = cmd.ExecuteScalar
                 Dim newid As Long
                 ' An empty table gives DBNull, so numbering starts at 1001.

@@ -145,10 +145,10 @@ Public Class frmVisitA
 
         Try
             txtid.Text = frmBFSeek.dsBF.Tables(0).Rows(l)(0).ToString
-            Dim [cDate] As Date = frmBFSeek.dsBF.Tables(0).Rows(l)(1)
-            Dim cTime As Date = frmBFSeek.dsBF.Tables(0).Rows(l)(2)
-            ' Both pickers get the row's date joined with its time, with seconds set to zero. One
-            ' shows the date and the other shows HH:mm.
+            Dim [cDate] As Date = IIf(IsDBNull(frmBFSeek.dsBF.Tables(0).Rows(l)(1)), Now, frmBFSeek.dsBF.Tables(0).Rows(l)(1))
+            Dim cTime As Date = IIf(IsDBNull(frmBFSeek.dsBF.Tables(0).Rows(l)(2)), Now, frmBFSeek.dsBF.Tables(0).Rows(l)(2))
+            ' Both pickers get the row's date joined with its time, with seconds set to zero; an
+            ' empty date or time takes the current one. One shows the date and the other shows HH:mm.
             DateTimePicker1.Value = New Date([cDate].Year, [cDate].Month, [cDate].Day, cTime.Hour, cTime.Minute, 0)
             DateTimePicker2.Value = New Date([cDate].Year, [cDate].Month, [cDate].Day, cTime.Hour, cTime.Minute, 0)
             txtTitle.Text = frmBFSeek.dsBF.Tables(0).Rows(l)(3).ToString

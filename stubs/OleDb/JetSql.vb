@@ -1,6 +1,6 @@
 ' Part of the Access/Jet stand-in (System.Data.OleDb over SQLite): turns the program's Jet SQL into
-' SQLite's and supplies the Jet functions it uses (iif, right, Format, date, Now, DateDiff,
-' DatePart) as Mono.Data.Sqlite functions, so that each query gives the results Access gives.
+' SQLite's and supplies the Jet functions it uses (iif, right, Mid, Val, Format, date, Now,
+' DateDiff, DatePart) as Mono.Data.Sqlite functions, so that each query gives the results Access gives.
 Imports System.Globalization
 Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
@@ -62,8 +62,8 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Shared Sub RegisterFunctions()
-            For Each t As Type In New Type() {GetType(JetIif), GetType(JetRight), GetType(JetFormat), GetType(JetDate), _
-                                              GetType(JetNow), GetType(JetDateDiff), GetType(JetDatePart)}
+            For Each t As Type In New Type() {GetType(JetIif), GetType(JetRight), GetType(JetMid), GetType(JetVal), GetType(JetFormat), _
+                                              GetType(JetDate), GetType(JetNow), GetType(JetDateDiff), GetType(JetDatePart)}
                 SqliteFunction.RegisterFunction(t)
             Next
         End Sub
@@ -129,6 +129,25 @@ Namespace Global.System.Data.OleDb
         Public Overrides Function Invoke(ByVal args() As Object) As Object
             If TypeOf args(0) Is DBNull OrElse TypeOf args(1) Is DBNull Then Return DBNull.Value
             Return Strings.Right(CStr(args(0)), CInt(args(1)))
+        End Function
+    End Class
+
+    <SqliteFunction(Name:="mid", Arguments:=2, FuncType:=FunctionType.Scalar)> _
+    Friend Class JetMid
+        Inherits SqliteFunction
+        Public Overrides Function Invoke(ByVal args() As Object) As Object
+            If TypeOf args(0) Is DBNull Then Return DBNull.Value
+            Return Mid(CStr(args(0)), CInt(args(1)))
+        End Function
+    End Class
+
+    ''' <summary>Val(s): the number its leading digits make, so ids' counters compare as numbers.</summary>
+    <SqliteFunction(Name:="val", Arguments:=1, FuncType:=FunctionType.Scalar)> _
+    Friend Class JetVal
+        Inherits SqliteFunction
+        Public Overrides Function Invoke(ByVal args() As Object) As Object
+            If TypeOf args(0) Is DBNull Then Return DBNull.Value
+            Return Val(CStr(args(0)))
         End Function
     End Class
 

@@ -289,13 +289,15 @@ Public Class CustomerTabTests
     <Fact>
     Public Sub ContactAndVisitIdsAreLYyDdMmWithACounterPerTable()
         Ui.Run(Sub()
-                   Scalar("insert into linkman(id,linkname,cusid) values('L2401011050','旧','C9')")
+                   Scalar("insert into linkman(id,linkname,cusid) values('L2401019999','旧','C9')")
                    Dim cus = OpenCustomer(1)
                    Dim day As String = "L" & Now.ToString("yyddMM")
                    Contact(cus.ToolStripMenuItemLXRAdd, "李四")
+                   Contact(cus.ToolStripMenuItemLXRAdd, "王五")
                    Visit(cus.addBFToolStripMenuItem, "首访", Now)
                    Booking(cus.addYYToolStripMenuItem, "签约", Now)
-                   Assert.Equal(day & "1051", Scalar("select id from linkman where linkname='李四'"))
+                   ' The counter goes on past 9999 as a number.
+                   Assert.Equal(day & "10000 " & day & "10001", Scalar("select group_concat(id,' ') from (select id from linkman where cusid<>'C9' order by id)"))
                    Assert.Equal(day & "1001 " & day & "1002", Scalar("select group_concat(id,' ') from (select id from visit order by ctype desc)"))
                End Sub)
     End Sub

@@ -66,6 +66,8 @@ Public Class SearchTests
                    Ui.Click(Forms.frmMain.VistToolStripButton)
                    Dim f = Forms.frmBFSeek
                    Assert.Equal({"L1", "L2"}, Col(f.DataGridView1, "id"))
+                   ' A visit without a time still shows its fields.
+                   Scalar("update visit set ctime=null where id='L1'")
                    f.ToolStripTextBox1.Text = "报价"
                    Ui.Click(f.ToolStripButton1)
                    Assert.Equal({"L1"}, Col(f.DataGridView1, "id"))
@@ -120,8 +122,8 @@ Public Class SearchTests
                                  End Sub
                    Ui.Click(f.ToolStripButton3)
                    Assert.True(open)
-                   Assert.Equal(2, Ui.Messages.Count)
-                   Assert.Contains("locked", Ui.Messages(1))
+                   Assert.Equal(4, Ui.Messages.Count)
+                   Assert.Contains("locked", Ui.Messages(3))
                    Assert.Equal({"回访"}, Col(f.DataGridView1, "title"))
                    Assert.Equal("回访", Scalar("select title from visit where id='L2'"))
                End Sub)
