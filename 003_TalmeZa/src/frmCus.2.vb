@@ -223,6 +223,8 @@ Partial Public Class frmCus
                 MsgBox("客户信息更新成功!", MsgBoxStyle.Information, "提示")
                 frmMain.createCusTree()
             Catch ex As Exception
+                ' A refused update puts the row back as stored, so no later save sends it again.
+                dsCus.Tables("customer").RejectChanges()
                 MsgBox(ex.ToString)
             End Try
         Else
@@ -320,6 +322,12 @@ Partial Public Class frmCus
                 End If
 
             Catch ex As Exception
+                ' A refused insert drops the new row and its id, so saving again inserts instead of
+                ' updating the record at i.
+                If dsCus.HasChanges Then
+                    dsCus.Tables("customer").RejectChanges()
+                    txtCusID.Text = ""
+                End If
                 MsgBox(ex.ToString)
             End Try
         End If

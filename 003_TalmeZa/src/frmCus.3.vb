@@ -46,9 +46,9 @@ Partial Public Class frmCus
             Me.dsTH.Reset()
             Me.daTH.SelectCommand = objCmdLxr
             Me.daTH.Fill(dsTH, "telphone")
-            Me.DataGridViewTH.DataSource = Me.dsTH.Tables("telphone")
-
+            ' Set before the data source, or the grid makes its own columns besides those below.
             Me.DataGridViewTH.AutoGenerateColumns = False
+            Me.DataGridViewTH.DataSource = Me.dsTH.Tables("telphone")
 
             columnid.DataPropertyName = "id"
             columnid.HeaderText = "id"
@@ -151,13 +151,13 @@ Partial Public Class frmCus
         rsp = MsgBox("确实要删除此条记录吗?", MsgBoxStyle.YesNo + vbQuestion, "询问")
         If (rsp = MsgBoxResult.Yes) Then
             Try
-                ' The grid row index is used as the DataTable row index, so this relies on the
-                ' grid showing the table rows in their stored order.
-                Dim aRow As DataRow = Me.dsLxr.Tables("linkman").Rows(Me.DataGridViewLXR.CurrentRow.Index)
+                Dim aRow As DataRow = CType(Me.DataGridViewLXR.CurrentRow.DataBoundItem, DataRowView).Row
                 aRow.Delete()
                 daLxr.Update(Me.dsLxr, "linkman")
             Catch ex As Exception
-
+                ' A refused delete leaves the grid as stored.
+                Me.dsLxr.Tables("linkman").RejectChanges()
+                MsgBox(ex.Message)
             End Try
 
         End If
@@ -216,11 +216,12 @@ Partial Public Class frmCus
         rsp = MsgBox("确实要删除此条记录吗?", MsgBoxStyle.YesNo + vbQuestion, "询问")
         If (rsp = MsgBoxResult.Yes) Then
             Try
-                Dim aRow As DataRow = Me.dsBF.Tables("visit").Rows(Me.DataGridViewBF.CurrentRow.Index)
+                Dim aRow As DataRow = CType(Me.DataGridViewBF.CurrentRow.DataBoundItem, DataRowView).Row
                 aRow.Delete()
                 daBF.Update(Me.dsBF, "visit")
             Catch ex As Exception
-
+                Me.dsBF.Tables("visit").RejectChanges()
+                MsgBox(ex.Message)
             End Try
 
         End If
@@ -256,12 +257,13 @@ Partial Public Class frmCus
         rsp = MsgBox("确实要删除此条记录吗?", MsgBoxStyle.YesNo + vbQuestion, "询问")
         If (rsp = MsgBoxResult.Yes) Then
             Try
-                Dim aRow As DataRow = Me.dsYY.Tables("booking").Rows(Me.DataGridViewYY.CurrentRow.Index)
+                Dim aRow As DataRow = CType(Me.DataGridViewYY.CurrentRow.DataBoundItem, DataRowView).Row
                 aRow.Delete()
                 daYY.Update(Me.dsYY, "booking")
 
             Catch ex As Exception
-
+                Me.dsYY.Tables("booking").RejectChanges()
+                MsgBox(ex.Message)
             End Try
 
         End If
@@ -309,23 +311,24 @@ Partial Public Class frmCus
         rsp = MsgBox("删除这条销售记录同时会删除相关销售信息,确实要删除吗?", MsgBoxStyle.YesNo + vbQuestion, "询问")
         If (rsp = MsgBoxResult.Yes) Then
             Try
-                Dim aRow As DataRow = Me.dsOrder.Tables("orders").Rows(Me.DataGridViewOrder.CurrentRow.Index)
+                Dim aRow As DataRow = CType(Me.DataGridViewOrder.CurrentRow.DataBoundItem, DataRowView).Row
 
                 '删除订单,删除详细信息
                 Dim linkStr As String = "delete * from orderdetail where orderID=?"
-                ' Line items are removed first by a direct command, so no orderdetail rows are
-                ' left pointing at the deleted order.
+                ' Line items are removed by a direct command once the order is gone, so an order
+                ' the database refuses to delete keeps its lines.
                 Dim objCmdLXR As New OleDbCommand(linkStr, connDB)
                 ' The id is read before aRow.Delete, because a DataRow marked deleted no longer
                 ' gives access to its current field values.
                 objCmdLXR.Parameters.AddWithValue("@orderID", aRow(0))
-                objCmdLXR.ExecuteNonQuery()
 
                 aRow.Delete()
                 daOrder.Update(dsOrder, "orders")
+                objCmdLXR.ExecuteNonQuery()
 
             Catch ex As Exception
-
+                dsOrder.Tables("orders").RejectChanges()
+                MsgBox(ex.Message)
             End Try
 
         End If
@@ -458,7 +461,7 @@ Partial Public Class frmCus
         rsp = MsgBox("确实要删除此条记录吗?", MsgBoxStyle.YesNo + vbQuestion, "询问")
         If (rsp = MsgBoxResult.Yes) Then
             Try
-                Dim aRow As DataRow = Me.dsTH.Tables("telphone").Rows(Me.DataGridViewTH.CurrentRow.Index)
+                Dim aRow As DataRow = CType(Me.DataGridViewTH.CurrentRow.DataBoundItem, DataRowView).Row
                 Dim delstr As String = "delete from tellog where id=?"
                 Dim objCmd As New OleDbCommand
                 objCmd = New OleDbCommand(delstr, connDB)

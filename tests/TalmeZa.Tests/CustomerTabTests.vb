@@ -132,6 +132,21 @@ Public Class CustomerTabTests
                    Assert.All(Ui.Messages.Skip(1), Sub(m) Assert.Contains("locked", m))
                    Assert.Equal({"李四"}, Col(cus.DataGridViewLXR, "linkname"))
                    Assert.Equal("李四", Scalar("select group_concat(linkname) from linkman"))
+                   ' On a sorted grid the contact on the selected line is deleted; a delete the
+                   ' database refuses is reported and the contact stays listed.
+                   Scalar("drop trigger lock_ins")
+                   Contact(cus.ToolStripMenuItemLXRAdd, "王五")
+                   cus.DataGridViewLXR.Sort(cus.DataGridViewLXR.Columns("phone"), System.ComponentModel.ListSortDirection.Ascending)
+                   Pick(cus.DataGridViewLXR, 0)
+                   Ui.Click(cus.ToolStripMenuItemLXRDel)
+                   Assert.Equal("李四", Scalar("select group_concat(linkname) from linkman"))
+                   Scalar("create trigger lock_del before delete on linkman begin select raise(abort,'locked'); end")
+                   Pick(cus.DataGridViewLXR, 0)
+                   Ui.Click(cus.ToolStripMenuItemLXRDel)
+                   Assert.Equal({"李四"}, Col(cus.DataGridViewLXR, "linkname"))
+                   Assert.Equal("李四", Scalar("select group_concat(linkname) from linkman"))
+                   Assert.Equal(6, Ui.Messages.Count)
+                   Assert.Contains("locked", Ui.Messages.Last())
                End Sub)
     End Sub
 
@@ -182,6 +197,23 @@ Public Class CustomerTabTests
                    Assert.All(Ui.Messages.Skip(1), Sub(m) Assert.Contains("locked", m))
                    Assert.Equal({"首访改"}, Col(cus.DataGridViewBF, "title"))
                    Assert.Equal("首访改", Scalar("select group_concat(title) from visit"))
+                   ' On a sorted grid the visit on the selected line is deleted; a delete the database
+                   ' refuses is reported and the visit stays listed.
+                   Scalar("drop trigger lock_upd")
+                   Scalar("drop trigger lock_ins")
+                   Visit(cus.addBFToolStripMenuItem, "回访", #3/6/2024 4:20:00 PM#)
+                   Ui.Raise(cus, "frmCus_Activated")
+                   cus.DataGridViewBF.Sort(cus.DataGridViewBF.Columns("mdate"), System.ComponentModel.ListSortDirection.Descending)
+                   Pick(cus.DataGridViewBF, 0)
+                   Ui.Click(cus.delBFToolStripMenuItem)
+                   Assert.Equal("首访改", Scalar("select group_concat(title) from visit"))
+                   Scalar("create trigger lock_del before delete on visit begin select raise(abort,'locked'); end")
+                   Pick(cus.DataGridViewBF, 0)
+                   Ui.Click(cus.delBFToolStripMenuItem)
+                   Assert.Equal({"首访改"}, Col(cus.DataGridViewBF, "title"))
+                   Assert.Equal("首访改", Scalar("select group_concat(title) from visit"))
+                   Assert.Equal(6, Ui.Messages.Count)
+                   Assert.Contains("locked", Ui.Messages.Last())
                End Sub)
     End Sub
 
@@ -227,6 +259,23 @@ Public Class CustomerTabTests
                    Assert.All(Ui.Messages.Skip(2), Sub(m) Assert.Contains("locked", m))
                    Assert.Equal({"复约"}, Col(cus.DataGridViewYY, "title"))
                    Assert.Equal("复约", Scalar("select group_concat(title) from visit where ctype=0"))
+                   ' On a sorted grid the booking on the selected line is deleted; a delete the
+                   ' database refuses is reported and the booking stays listed.
+                   Scalar("drop trigger lock_upd")
+                   Scalar("drop trigger lock_ins")
+                   Booking(cus.addYYToolStripMenuItem, "再约", #4/6/2024 9:00:00 AM#)
+                   Ui.Raise(cus, "frmCus_Activated")
+                   cus.DataGridViewYY.Sort(cus.DataGridViewYY.Columns("mdate"), System.ComponentModel.ListSortDirection.Descending)
+                   Pick(cus.DataGridViewYY, 0)
+                   Ui.Click(cus.delYYToolStripMenuItem)
+                   Assert.Equal("复约", Scalar("select group_concat(title) from visit where ctype=0"))
+                   Scalar("create trigger lock_del before delete on visit begin select raise(abort,'locked'); end")
+                   Pick(cus.DataGridViewYY, 0)
+                   Ui.Click(cus.delYYToolStripMenuItem)
+                   Assert.Equal({"复约"}, Col(cus.DataGridViewYY, "title"))
+                   Assert.Equal("复约", Scalar("select group_concat(title) from visit where ctype=0"))
+                   Assert.Equal(7, Ui.Messages.Count)
+                   Assert.Contains("locked", Ui.Messages.Last())
                End Sub)
     End Sub
 
@@ -253,6 +302,25 @@ Public Class CustomerTabTests
                    Ui.Click(cus.ToolStripMenuOrderDel)
                    Assert.Equal(0, CInt(Scalar("select (select count(*) from orders)+(select count(*) from orderdetail)")))
                    Assert.Equal({"删除这条销售记录同时会删除相关销售信息,确实要删除吗?"}, Ui.Messages)
+                   ' On a sorted grid the order on the selected line is deleted with its lines; an
+                   ' order the database refuses to delete is reported and keeps its lines.
+                   Order(cus.ToolStripMenuOrderAdd, Sub(d) Tick(d, 0, 1, 10))
+                   Order(cus.ToolStripMenuOrderAdd, Sub(d) Tick(d, 1, 2, 10))
+                   Ui.Raise(cus, "frmCus_Activated")
+                   cus.DataGridViewOrder.Sort(cus.DataGridViewOrder.Columns("orderID"), System.ComponentModel.ListSortDirection.Descending)
+                   Pick(cus.DataGridViewOrder, 0)
+                   Assert.Equal({"本 2 20"}, Lines(cus))
+                   Ui.Click(cus.ToolStripMenuOrderDel)
+                   Assert.Equal("笔", Scalar("select group_concat(name) from orderdetail"))
+                   Assert.Equal(1, CInt(Scalar("select count(*) from orders")))
+                   Scalar("create trigger lock_del before delete on orders begin select raise(abort,'locked'); end")
+                   Pick(cus.DataGridViewOrder, 0)
+                   Ui.Click(cus.ToolStripMenuOrderDel)
+                   Assert.Equal(1, cus.DataGridViewOrder.Rows.Count)
+                   Assert.Equal("笔", Scalar("select group_concat(name) from orderdetail"))
+                   Assert.Equal(1, CInt(Scalar("select count(*) from orders")))
+                   Assert.Equal(4, Ui.Messages.Count)
+                   Assert.Contains("locked", Ui.Messages.Last())
                End Sub)
     End Sub
 
@@ -261,6 +329,7 @@ Public Class CustomerTabTests
         Ui.Run(Sub()
                    SeedProductsAndCalls()
                    Dim cus = OpenCustomer(5)
+                   Assert.Equal({"id", "telcode", "sdate", "type", "edate", "remark"}, cus.DataGridViewTH.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.Name).ToArray())
                    Assert.Equal({"13900000000", "02088881234", "02088881234"}, Col(cus.DataGridViewTH, "telcode"))
                    Assert.Equal({"来电", "去电", "来电"}, Col(cus.DataGridViewTH, "type"))
                    cus.DataGridViewTH.CurrentCell = cus.DataGridViewTH.Rows(1).Cells("remark")
@@ -273,6 +342,12 @@ Public Class CustomerTabTests
                    Assert.Equal({"02088881234", "02088881234"}, Col(cus.DataGridViewTH, "telcode"))
                    Assert.Equal(0, CInt(Scalar("select count(*) from tellog where userID='op1'")))
                    Assert.Equal({Del}, Ui.Messages)
+                   ' A second delete, below the first, takes the selected call.
+                   Pick(cus.DataGridViewTH, 1)
+                   Ui.Click(cus.ToolStripMenuItemDelTH)
+                   Assert.Equal("2024-03-06 10:00:00", Scalar("select group_concat(sdate) from tellog where cusid='C2401011001'"))
+                   Assert.Equal({"02088881234"}, Col(cus.DataGridViewTH, "telcode"))
+                   Assert.Equal({Del, Del}, Ui.Messages)
                End Sub)
     End Sub
 

@@ -56,6 +56,18 @@ Public Class CustomerTests
                    Assert.Equal("删除客户丁", Scalar("select msg from managerlog order by id desc"))
                    Assert.Equal("丙", f.txtCusName.Text)
                    Assert.Equal({"客户信息更新成功!", "客户信息添加成功!", "确实要删除此条记录吗?"}, Ui.Messages)
+                   ' A new customer the database refuses stays new: saving again does not overwrite
+                   ' the customer shown before.
+                   Scalar("create trigger lock_ins before insert on customer begin select raise(abort,'locked'); end")
+                   Ui.Click(f.btnCusAdd)
+                   f.txtCusName.Text = "戊"
+                   f.txtCusPhone.Text = "5"
+                   Ui.Click(f.btnCusSave)
+                   Ui.Click(f.btnCusSave)
+                   Assert.Equal("", f.txtCusID.Text)
+                   Assert.Equal("甲 1,乙 2,丙 3", Scalar("select group_concat(name||' '||phone) from (select name,phone from customer order by id)"))
+                   Assert.Equal(5, Ui.Messages.Count)
+                   Assert.All(Ui.Messages.Skip(3), Sub(s) Assert.Contains("locked", s))
                End Sub)
     End Sub
 

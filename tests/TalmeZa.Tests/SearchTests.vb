@@ -52,6 +52,14 @@ Public Class SearchTests
                    Ui.Click(f.全部客户的报表ToolStripMenuItem)
                    Assert.Equal({"C1", "C2"}, rows)
                    Assert.Empty(Ui.Messages)
+                   ' A customer whose optional fields are empty (null) shows the ones stored.
+                   Scalar("insert into customer(id,name,phone,birthday) values('C3','王五','333','1980-01-02 00:00:00')")
+                   f.ToolStripTextBox1.Text = "333"
+                   Ui.Click(f.ToolStripButton3)
+                   Ui.OnDialog = Sub(d) detail = DirectCast(d, frmCustomer).lbl01.Text & DirectCast(d, frmCustomer).lbl07.Text & DirectCast(d, frmCustomer).lbl17.Text
+                   Ui.Click(f.ToolStripButton1)
+                   Assert.Equal("王五333", detail)
+                   Assert.Empty(Ui.Messages)
                End Sub)
     End Sub
 
