@@ -234,10 +234,9 @@ Partial Public Class frmCus
             '生成编码
             Dim tmpStr As New OleDb.OleDbCommand
             tmpStr.Connection = connDB
-            ' The sequence number is taken from the last five characters of the existing ids. The
-            ' maximum is compared as text, which matches numeric order only while every id ends in
-            ' five digits.
-            tmpStr.CommandText = "select max(right(id,5)) from customer"
+            ' The sequence number is taken from what follows the date part of the existing ids,
+            ' compared as a number, so it goes on past 99999.
+            tmpStr.CommandText = "select max(val(mid(id,8))) from customer"
             Dim tmpData As Object = tmpStr.ExecuteScalar
             Dim tmpNumber As Long
             ' MAX over an empty table returns DBNull, so the first customer gets sequence 10001.
@@ -261,7 +260,7 @@ Partial Public Class frmCus
                 strDay = nowDate.Day
             End If
             ' Builds the id as "C", then the last two digits of the year, then month, day and
-            ' sequence. With a five-digit sequence this is a 12-character id.
+            ' sequence. With a five-digit sequence this is a 12-character id, then 13.
             Dim strCode As String = "C" & nowDate.Year.ToString.Substring(2, 2) & strMonth & strDay & tmpNumber
             Try
                 ' Setting the id raises txtCusID_TextChanged, which reloads all the detail grids

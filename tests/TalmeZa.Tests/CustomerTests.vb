@@ -79,21 +79,27 @@ Public Class CustomerTests
                    f.txtCusMobile.Text = "139"
                    Ui.Click(f.btnCusSave)
                    Assert.Equal("C" & Format(Now, "yyMMdd") & "10001", Scalar("select id from customer"))
-                   AddCustomer("C99123110041", "乙", "2")
+                   AddCustomer("C99123199999", "乙", "2")
                    f.Dispose()
                    f = OpenCustomers()
                    Ui.Click(f.btnCusAdd)
                    f.txtCusName.Text = "丙"
                    f.txtCusPhone.Text = "3"
                    Ui.Click(f.btnCusSave)
-                   Assert.Equal("C" & Format(Now, "yyMMdd") & "10042", Scalar("select id from customer where name='丙'"))
+                   Assert.Equal("C" & Format(Now, "yyMMdd") & "100000", Scalar("select id from customer where name='丙'"))
+                   ' The sequence goes on as a number past 99999.
+                   Ui.Click(f.btnCusAdd)
+                   f.txtCusName.Text = "戊"
+                   f.txtCusPhone.Text = "4"
+                   Ui.Click(f.btnCusSave)
+                   Assert.Equal("C" & Format(Now, "yyMMdd") & "100001", Scalar("select id from customer where name='戊'"))
                    ' Name and a phone or mobile are required.
                    Ui.Click(f.btnCusAdd)
                    Ui.Click(f.btnCusSave)
                    f.txtCusName.Text = "丁"
                    Ui.Click(f.btnCusSave)
-                   Assert.Equal(3L, Scalar("select count(*) from customer"))
-                   Assert.Equal({"客户信息添加成功!", "客户信息添加成功!", "客户姓名不可为空!", "客户电话不可为空!"}, Ui.Messages)
+                   Assert.Equal(4L, Scalar("select count(*) from customer"))
+                   Assert.Equal({"客户信息添加成功!", "客户信息添加成功!", "客户信息添加成功!", "客户姓名不可为空!", "客户电话不可为空!"}, Ui.Messages)
                End Sub)
     End Sub
 
