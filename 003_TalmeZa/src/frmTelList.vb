@@ -61,6 +61,7 @@ Public Class frmTelList
         ListView1.Columns.Add("通话时间", 128, HorizontalAlignment.Left)
         ListView1.Columns.Add("备注", 180, HorizontalAlignment.Left)
 
+        Dim reader As OleDbDataReader = Nothing
         Try
             Dim cmd As OleDbCommand = New OleDbCommand
             cmd.Connection = connDB
@@ -70,7 +71,7 @@ Public Class frmTelList
             If userId IsNot Nothing Then
                 cmd.Parameters.AddWithValue("@userID", userId)
             End If
-            Dim reader As OleDbDataReader = cmd.ExecuteReader
+            reader = cmd.ExecuteReader
             While reader.Read
                 Dim ele As ListViewItem = New ListViewItem
                 ' Reader indices follow the SELECT column order: 0 id, 1 telcode, 2 sdate, 3
@@ -79,9 +80,10 @@ Public Class frmTelList
                 ' Tag keeps the id that the delete handlers pass to their query.
                 ele.Tag = reader(0)
                 ele.SubItems.Add(Format(reader(2), "yyyy/MM/dd HH:mm"))
-                ele.SubItems.Add(reader(3))
+                ' An empty end time or remark (Null) shows as an empty cell.
+                ele.SubItems.Add(reader(3) & "")
 
-                ele.SubItems.Add(reader(5))
+                ele.SubItems.Add(reader(5) & "")
                 ' ctype picks the icon. ImageList2 holds two images, so 0 and 1 are the values
                 ' that show one.
                 ele.ImageIndex = reader(4)
@@ -89,6 +91,7 @@ Public Class frmTelList
             End While
             reader.Close()
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
             MessageBox.Show(ex.ToString)
         End Try
 
@@ -129,7 +132,7 @@ Public Class frmTelList
                     Dim strsql As String = "delete from tellog where id=?"
                     Dim comm As OleDbCommand = New OleDbCommand
                     comm = New OleDbCommand(strsql, connDB)
-                    comm.Parameters.AddWithValue("@id", ListView1.FocusedItem.Tag)
+                    comm.Parameters.AddWithValue("@id", ListView1.SelectedItems(0).Tag)
                     comm.ExecuteNonQuery()
                     ListView1.Items.Remove(ListView1.SelectedItems(0))
 
@@ -149,7 +152,7 @@ Public Class frmTelList
                     Dim strsql As String = "delete from tellog where id=?"
                     Dim comm As OleDbCommand = New OleDbCommand
                     comm = New OleDbCommand(strsql, connDB)
-                    comm.Parameters.AddWithValue("@id", ListView1.FocusedItem.Tag)
+                    comm.Parameters.AddWithValue("@id", ListView1.SelectedItems(0).Tag)
                     comm.ExecuteNonQuery()
                     ListView1.Items.Remove(ListView1.SelectedItems(0))
 

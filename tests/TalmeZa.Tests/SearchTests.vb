@@ -300,20 +300,34 @@ Public Class SearchTests
                    For i As Integer = 0 To 50
                        Scalar("insert into tellog(telcode,ctype,userID,sdate) values(?,?,'Admin',?)", "T" & i, i Mod 2, Now.AddHours(-i))
                    Next
+                   ' A call without an end time or remark is listed with those cells empty.
+                   Scalar("update tellog set edate=null, remark=null where telcode='T7'")
                    Forms.frmMain.Show()
                    Ui.Click(Forms.frmMain.TelToolStripButton)
                    Dim f = Forms.frmTelList
                    Assert.Equal(Enumerable.Range(0, 50).Select(Function(i) "T" & i), Calls(f))
+                   Assert.Equal({"", ""}, {f.ListView1.Items(7).SubItems(2).Text, f.ListView1.Items(7).SubItems(3).Text})
                    f.ListView1.Items(0).Selected = True
                    f.ListView1.Items(0).Focused = True
                    Ui.Click(f.ToolStripButton3)
                    Assert.Equal(0L, Scalar("select count(*) from tellog where telcode='T0'"))
                    Assert.Equal("T1", Calls(f)(0))
+                   ' The selected line's call is deleted though the focus is on another line: by the
+                   ' button (T2), then by the menu (T4).
+                   For Each del In {New Object() {f.ToolStripButton3, 1}, New Object() {f.删除ToolStripMenuItem, 2}}
+                       f.ListView1.SelectedItems.Clear()
+                       f.ListView1.Items(CInt(del(1))).Selected = True
+                       f.ListView1.FocusedItem = f.ListView1.Items(0)
+                       Ui.Click(del(0))
+                   Next
+                   Assert.Equal({"T1", "T3", "T5"}, Calls(f).Take(3))
+                   Assert.Equal(0L, Scalar("select count(*) from tellog where telcode in ('T2','T4')"))
+                   Assert.Equal(1L, Scalar("select count(*) from tellog where telcode='T1'"))
                    ' 来电 unticked: only the outgoing calls (ctype 1) of the whole range, no longer 50 at most.
                    DirectCast(DirectCast(f.ToolStrip1.Items(5), ToolStripControlHost).Control, CheckBox).Checked = False
                    Ui.Click(f.ToolStripButton1)
                    Assert.Equal(Enumerable.Range(0, 25).Select(Function(i) "T" & (2 * i + 1)), Calls(f))
-                   Assert.Equal({"确实要删除吗?"}, Ui.Messages)
+                   Assert.Equal({"确实要删除吗?", "确实要删除吗?", "确实要删除吗?"}, Ui.Messages)
                End Sub)
     End Sub
 
