@@ -63,9 +63,9 @@ Partial Public Class frmMain
         lsvAllTel.Columns.Add("时间", 78, HorizontalAlignment.Left)
 
         ' load alltel to listview
+        Dim oDr As OleDbDataReader = Nothing
         Try
             Dim oCmd As New OleDbCommand()
-            Dim oDr As OleDbDataReader
             Dim oLvi As ListViewItem
 
             oCmd.Connection = connDB
@@ -96,6 +96,7 @@ Partial Public Class frmMain
             End While
             oDr.Close()
         Catch ex As Exception
+            If oDr IsNot Nothing Then oDr.Close()
             MessageBox.Show("电话清单出错")
         End Try
 
@@ -144,9 +145,11 @@ Partial Public Class frmMain
             DataGridViewNear.Columns.Clear()
 
             ' Format(cdate,'MM/DD') returns the visit date as text, shown in the ydate column.
+            ' DateDiff('d',Now(),cdate) counts the days from today to the visit: today and the two
+            ' days after it are listed, not past visits nor later ones.
             sql = "select id,title,iif(ctype=0,'预约',iif(ctype=1,'拜访'))  as type,Format(cdate,'MM/DD') as ydate " & _
                   " from visit" & _
-                  " where DateDiff('d',cdate,Now())<3 and state=0 order by addtime asc"
+                  " where DateDiff('d',Now(),cdate) between 0 and 2 and state=0 order by addtime asc"
             oCmd = New OleDbCommand(sql, connDB)
             oDa.SelectCommand = oCmd
             oDa.Fill(ds, "Near")
@@ -344,10 +347,10 @@ Partial Public Class frmMain
 
             oCmd = New OleDbCommand(strsql, connDB)
             ' The number is wrapped in % on both sides, so any phone or mobile containing it
-            ' matches. For example, 8888 matches 02088881234, and an empty caller number matches
-            ' every customer.
-            oCmd.Parameters.AddWithValue("?", "%" & lblTelephone.Text & "%")
-            oCmd.Parameters.AddWithValue("?", "%" & lblTelephone.Text & "%")
+            ' matches. For example, 8888 matches 02088881234. An empty (withheld) caller number
+            ' is passed as Null, which matches no customer.
+            oCmd.Parameters.AddWithValue("?", IIf(tel = "", DBNull.Value, "%" & lblTelephone.Text & "%"))
+            oCmd.Parameters.AddWithValue("?", IIf(tel = "", DBNull.Value, "%" & lblTelephone.Text & "%"))
             oDa.SelectCommand = oCmd
             oDa.Fill(ds, "cus")
             Dim custcount As Short = 0
@@ -398,7 +401,7 @@ Partial Public Class frmMain
                 ToolStripStatusLabel3.Text = "设备状态：手柄摘机"
             Case 6
                 tmrFont.Stop()
-                ToolStripStatusLabel3.Text = "设备状态：手柄摘机"
+                ToolStripStatusLabel3.Text = "设备状态：手柄挂机"
             Case 7
                 tmrFont.Stop()
                 ToolStripStatusLabel3.Text = "设备状态：免提摘机"
@@ -450,7 +453,7 @@ Partial Public Class frmMain
                 Try
 
                     ' Takes the tellog id part of the Tag built in frmMain_Load.
-                    strsql = "delete from tellog where id=" & lsvAllTel.FocusedItem.Tag.ToString.Split("+")(0)
+                    strsql = "delete from tellog where id=" & lsvAllTel.SelectedItems(0).Tag.ToString.Split("+")(0)
 
                     Dim oCmd As New OleDbCommand()
                     oCmd = New OleDbCommand(strsql, connDB)

@@ -45,6 +45,7 @@ Partial Public Class frmMain
                                 .seekCusbyID(aResultTemp(0))
                             End With
                         End If
+                        aResultTemp.Close()
 
                         Exit Sub
                     End If
@@ -73,6 +74,7 @@ Partial Public Class frmMain
                                 .seekCusbyID(aResultTemp(0))
                             End With
                         End If
+                        aResultTemp.Close()
 
                         Exit Sub
                     End If
@@ -278,6 +280,7 @@ Partial Public Class frmMain
             If aResultTemp.Read Then
                 logid = aResultTemp(0)
             End If
+            aResultTemp.Close()
         Catch ex As Exception
             MessageBox.Show("电话清单出错")
         End Try
@@ -500,6 +503,7 @@ Partial Public Class frmMain
                 Me.ToolStripMenuItemCusIDMove.DropDownItems.Add(ItemMove)
                 AddHandler ItemMove.Click, AddressOf ToolStripMenuItemCusID_OnClick
             End While
+            aResultTemp1.Close()
             With frmCus
                 .WindowState = FormWindowState.Maximized
                 .MdiParent = Me

@@ -35,11 +35,13 @@ Public Class frmMulCus
             Dim cmd As New OleDbCommand
             cmd = New OleDbCommand(str, connDB)
             cmd.Parameters.AddWithValue("?", DataGridView1.CurrentRow.Cells(0).Value & "")
-            ' An empty log id makes CLng throw; the error is swallowed and the form still closes.
+            ' An empty log id makes CLng throw, as does no current row above; the error is shown
+            ' and the form stays open, the call not yet tied to a customer.
             cmd.Parameters.AddWithValue("?", CLng(Me.txtTellogID.Text))
             cmd.ExecuteNonQuery()
         Catch ex As Exception
-
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
         Me.Close()
     End Sub

@@ -55,8 +55,8 @@ Public Class MainTests
                    Scalar("insert into tellog(telcode,cusid,ctype,userID,sdate) values('two','N',0,'Admin',?)", d.AddDays(-2))
                    Scalar("insert into tellog(telcode,cusid,ctype,userID,sdate) values('three','N',0,'Admin',?)", d.AddDays(-2).AddSeconds(-1))
                    Scalar("insert into tellog(telcode,cusid,ctype,userID,sdate) values('li','N',1,'li',?)", d.AddDays(-1))
-                   ' Visits not yet seen: today's list takes today, the coming list from two days back on.
-                   For Each v In {"today 0 0", "seen 0 1", "tomorrow 1 0", "later 10 0", "past2 -2 0", "past3 -3 0"}
+                   ' Visits not yet seen: today's list takes today, the coming list today and the two days after.
+                   For Each v In {"today 0 0", "seen 0 1", "tomorrow 1 0", "in2 2 0", "in3 3 0", "later 10 0", "past2 -2 0", "past3 -3 0"}
                        Dim p = v.Split(" "c)
                        Scalar("insert into visit(id,title,cdate,state,cusid) values(?,?,?,?,'C1')", p(0), p(0), d.AddDays(CInt(p(1))), CInt(p(2)))
                    Next
@@ -68,7 +68,7 @@ Public Class MainTests
                    m.Show()
                    Assert.Equal({"li", "two"}, Calls(m).Skip(1))
                    Assert.Equal({"today"}, Col(m.DataGridViewToday, "title"))
-                   Assert.Equal({"today", "tomorrow", "later", "past2"}, Col(m.DataGridViewNear, "title"))
+                   Assert.Equal({"today", "tomorrow", "in2"}, Col(m.DataGridViewNear, "title"))
                    Assert.Equal(Format(d.AddDays(1), "MM/dd"), Col(m.DataGridViewNear, "ydate")(1))
                    Assert.Equal({"拜访"}, Col(m.DataGridViewToday, "type"))
                    Assert.Equal({"今日过生日客户:yes"}, m.PanelBirthday.Controls.OfType(Of LinkLabel).Select(Function(l) l.Text))

@@ -288,6 +288,19 @@ Public Class PhoneTests
                    Assert.Equal("C10001", cus.txtCusID.Text)
                    Activate(main, calls, 1)
                    Assert.Equal({"", "075512345678", "2"}, {cus.txtCusID.Text, cus.rtxtCusRemark.Text, cus.txtTellogID.Text})
+                   ' A choice the database refuses is said, and the chooser stays open.
+                   Scalar("create trigger t before update on tellog begin select raise(abort,'locked'); end")
+                   Dim stayed As Boolean = False
+                   Ui.OnDialog = Sub(f)
+                                     Ui.Click(DirectCast(f, frmMulCus).Button1)
+                                     stayed = f.Visible
+                                 End Sub
+                   Activate(main, calls, 2)
+                   Assert.True(stayed)
+                   Assert.Contains("locked", Ui.Messages.Single())
+                   Assert.Equal("02077775555/M/0", Log("id=3"))
+                   Scalar("drop trigger t")
+                   Ui.Messages.Clear()
                    Ui.OnDialog = Sub(f) Ui.Click(DirectCast(f, frmMulCus).Button1)
                    Activate(main, calls, 2)
                    Assert.Equal("02077775555/C10002/0", Log("id=3"))
@@ -301,6 +314,13 @@ Public Class PhoneTests
                    Assert.Equal({"确实要删除吗?"}, Ui.Messages)
                    Assert.Equal(0L, CLng(Scalar("select count(*) from tellog where id=1")))
                    Assert.Equal({"2+N", "3+M"}, calls.Items.Cast(Of ListViewItem).Select(Function(i) CStr(i.Tag)))
+                   ' The selected call is deleted, though another line has the focus.
+                   calls.SelectedItems.Clear()
+                   calls.Items(1).Selected = True
+                   calls.FocusedItem = calls.Items(0)
+                   Ui.Click(main.mnuDelTel)
+                   Assert.Equal("2", CStr(Scalar("select group_concat(id) from tellog")))
+                   Assert.Equal({"2+N"}, calls.Items.Cast(Of ListViewItem).Select(Function(i) CStr(i.Tag)))
                End Sub)
     End Sub
 End Class
