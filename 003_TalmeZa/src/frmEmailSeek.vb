@@ -4,10 +4,11 @@ Public Class frmEmailSeek
     Public sql As String
 
     ''' <summary>
-    ''' This runs every time the window is activated, including when the mail dialog closes, so the
-    ''' grid is queried again and all ticks are reset.
+    ''' This runs every time the window is activated, including when the mail dialog closes; the
+    ''' grid is queried only the first time, so the ticks stay. 查询 queries it again.
     ''' </summary>
     Private Sub frmEmailSeek_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        If DataGridViewEmailList.DataSource IsNot Nothing Then Exit Sub
         sql = "select name ,email from customer where  email<>'' and (email like ?  or name like ?) order by name desc"
         EmailListBinding(sql, ToolStripTextBox1.Text)
     End Sub

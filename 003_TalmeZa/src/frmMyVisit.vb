@@ -34,10 +34,10 @@ Public Class frmMyVisit
         Dim strsql As String
         strsql = "select * from visit  where id=?"
 
+        Dim dr As OleDbDataReader = Nothing
         Try
 
             Dim cmd As New OleDbCommand
-            Dim dr As OleDbDataReader = Nothing
             cmd = New OleDbCommand(strsql, connDB)
             cmd.Parameters.AddWithValue("?", Me.strID)
             dr = cmd.ExecuteReader
@@ -62,6 +62,7 @@ Public Class frmMyVisit
             dr.Close()
             dr.Dispose()
         Catch ex As Exception
+            If dr IsNot Nothing Then dr.Close()
             MsgBox("显示VISIT出错")
         End Try
 
