@@ -106,7 +106,7 @@ Public Class frmProSeek
                 Dim mrow As DataRow
 
                 ' With no current row this throws, and the Catch leaves the data unchanged.
-                mrow = dsCPAll.Tables("product").Rows(DataGridViewProAll.CurrentRow.Index)
+                mrow = CType(DataGridViewProAll.CurrentRow.DataBoundItem, DataRowView).Row
                 mrow.Delete()
 
                 '更新数据
@@ -115,6 +115,8 @@ Public Class frmProSeek
 
 
             Catch ex As Exception
+                MsgBox(ex.Message)
+                dsCPAll.Tables("product").RejectChanges()
             End Try
         End If
     End Sub
@@ -133,8 +135,11 @@ Public Class frmProSeek
     End Sub
 
     Private Sub 全部产品的报表ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 全部产品的报表ToolStripMenuItem.Click
+        ' sql is put back afterwards, so the searched-products report still shows the search.
+        Dim searched As String = sql
         sql = "select serial,name,spec,unit,p_sale,p_cost,remark from product  order by addtime asc"
         frmRPTProduct.ShowDialog()
+        sql = searched
     End Sub
 
     Private Sub 查询的产品报表ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 查询的产品报表ToolStripMenuItem.Click
