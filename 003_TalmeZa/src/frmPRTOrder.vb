@@ -3,6 +3,7 @@ Imports Microsoft.Reporting.WinForms
 Public Class frmPRTOrder
 
     Private Sub frmPRTOrder_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim rd As OleDb.OleDbDataReader = Nothing
         Try
             Dim ds As New dsTalmeZa
             Dim rds As ReportDataSource
@@ -11,7 +12,7 @@ Public Class frmPRTOrder
             Dim sql As String = frmSaleSeek.sql
 
             Dim cmd As Object = New OleDb.OleDbCommand(sql, connDB)
-            Dim rd As OleDb.OleDbDataReader = cmd.ExecuteReader
+            rd = cmd.ExecuteReader
 
             ds.orders.Clear()
             ' Reset replaces LocalReport, dropping the designer's data source and report path, so
@@ -30,6 +31,7 @@ Public Class frmPRTOrder
             ReportViewer1.LocalReport.ReportEmbeddedResource = "TalmeZa.rptOrder.rdlc"
             ReportViewer1.RefreshReport()
         Catch ex As Exception
+            If rd IsNot Nothing Then rd.Close()
             MessageBox.Show(ex.ToString)
         End Try
     End Sub

@@ -63,10 +63,14 @@ Public Class frmSaleSeek
     End Sub
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
+        ' Closing the question reactivates this window, and Activated binds the grid anew, which
+        ' moves its current row: the selected order is noted before asking and found again after.
+        Dim orderID As String = ""
+        If DataGridViewOrder.CurrentRow IsNot Nothing Then orderID = DataGridViewOrder.CurrentRow.Cells(0).Value
         If MsgBox("删除这条销售记录同时会删除相关销售信息,确实要删除吗?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "询问") = vbYes Then
             Try
                 Dim dr As DataRow
-                dr = CType(DataGridViewOrder.CurrentRow.DataBoundItem, DataRowView).Row
+                dr = dsOrder.Tables("orders").Select("orderID='" & Replace(orderID, "'", "''") & "'")(0)
                 Dim cmdLines As New OleDbCommand("delete from orderdetail where orderID=?", connDB)
                 cmdLines.Parameters.AddWithValue("@orderID", dr("orderID"))
                 cmdLines.ExecuteNonQuery()
@@ -74,7 +78,8 @@ Public Class frmSaleSeek
                 dr.Delete()
                 daOrder.Update(dsOrder, "orders")
             Catch ex As Exception
-
+                MsgBox(ex.Message)
+                dsOrder.Tables("orders").RejectChanges()
             End Try
         End If
     End Sub
