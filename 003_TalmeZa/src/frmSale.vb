@@ -8,6 +8,9 @@ Public Class frmSale
     ''' </summary>
     Private Sub frmSale_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = "编辑订单"
+        ' Stored amounts are read as Int16 below; the quantity spinner takes them all, not only
+        ' its default 0 to 100.
+        NumericUpDown2.Maximum = Int16.MaxValue
         
         Try
             '载入定单草稿
@@ -15,18 +18,19 @@ Public Class frmSale
             ' Cells 0 to 9 of the order grid are read by position as id, customer id, contact,
             ' phone, mobile, address, postcode, add time, state and remark. Reordering that grid's
             ' columns breaks this mapping.
-            cusID.Text = frmSaleSeek.DataGridViewOrder.CurrentRow.Cells(1).Value
-            txtLinkman.Text = frmSaleSeek.DataGridViewOrder.CurrentRow.Cells(2).Value
-            txtPhone.Text = frmSaleSeek.DataGridViewOrder.CurrentRow.Cells(3).Value
-            txtMobile.Text = frmSaleSeek.DataGridViewOrder.CurrentRow.Cells(4).Value
-            txtAddress.Text = frmSaleSeek.DataGridViewOrder.CurrentRow.Cells(5).Value
-            txtPost.Text = frmSaleSeek.DataGridViewOrder.CurrentRow.Cells(6).Value
+            ' & "" shows an empty (Null) field as empty text instead of failing the conversion.
+            cusID.Text = frmSaleSeek.DataGridViewOrder.CurrentRow.Cells(1).Value & ""
+            txtLinkman.Text = frmSaleSeek.DataGridViewOrder.CurrentRow.Cells(2).Value & ""
+            txtPhone.Text = frmSaleSeek.DataGridViewOrder.CurrentRow.Cells(3).Value & ""
+            txtMobile.Text = frmSaleSeek.DataGridViewOrder.CurrentRow.Cells(4).Value & ""
+            txtAddress.Text = frmSaleSeek.DataGridViewOrder.CurrentRow.Cells(5).Value & ""
+            txtPost.Text = frmSaleSeek.DataGridViewOrder.CurrentRow.Cells(6).Value & ""
             Dim addTime As Date = frmSaleSeek.DataGridViewOrder.CurrentRow.Cells(7).Value
             ' The time of day is dropped because the picker shows a short date and Save writes the
             ' date back as "yyyy-MM-dd".
             DateTimePicker1.Value = New System.DateTime(addTime.Year, addTime.Month, addTime.Day, 0, 0, 0, 0)
-            ComboBoxState.Text = frmSaleSeek.DataGridViewOrder.CurrentRow.Cells(8).Value
-            txtRemark.Text = frmSaleSeek.DataGridViewOrder.CurrentRow.Cells(9).Value
+            ComboBoxState.Text = frmSaleSeek.DataGridViewOrder.CurrentRow.Cells(8).Value & ""
+            txtRemark.Text = frmSaleSeek.DataGridViewOrder.CurrentRow.Cells(9).Value & ""
             DataGridViewOrderDetail.Columns.Clear()
 
 
@@ -157,7 +161,7 @@ Public Class frmSale
             r = DataGridViewOrderDetail.RectangleToScreen(r)
             ' 转换为屏幕坐标
             NumericUpDown2.Location = Me.RectangleToClient(r).Location
-            ' The quantity spinner keeps its default range of 0 to 100 with whole numbers.
+            ' The quantity spinner takes whole numbers from 0 to Int16.MaxValue (set in Load).
             NumericUpDown2.Size = r.Size
             NumericUpDown2.Value = CType(Me.DataGridViewOrderDetail.CurrentCell.Value, Decimal)
             NumericUpDown2.Visible = True
@@ -207,10 +211,11 @@ Public Class frmSale
         delCmd.CommandText = "delete from orderdetail where orderid=?"
         delCmd.Parameters.AddWithValue("orderid", Me.id.Text)
         ' All lines of the order are deleted and only the ticked ones are inserted again. If an
-        ' insert fails, the method returns at once: the lines already written stay and the header
-        ' is not saved.
+        ' insert fails, it is shown and the other lines are still written; the header is then not
+        ' saved and the form stays open, so saving again writes all lines anew.
         delCmd.ExecuteNonQuery()
         '提交定单明细
+        Dim failed As Boolean = False
         For i As Int16 = 0 To Me.DataGridViewOrderDetail.Rows.Count - 1
             '只存储选中的产品
             If CBool(Me.DataGridViewOrderDetail.Rows(i).Cells(0).EditedFormattedValue) = True Then
@@ -238,18 +243,19 @@ Public Class frmSale
                     sqlcmd.ExecuteNonQuery()
                 Catch ee As Exception
                     MsgBox(ee.ToString)
-                    Exit Sub
+                    failed = True
                 End Try
             End If
         Next
+        If failed Then Exit Sub
 
 
         Try
             Dim row As DataRow
 
-            ' The table row is found by the grid row's position, so the order grid must show the
-            ' table rows in their stored order.
-            row = frmSaleSeek.dsOrder.Tables("orders").Rows(frmSaleSeek.DataGridViewOrder.CurrentRow.Index)
+            ' The row behind the grid's current line, from which Load read the order; a sorted grid
+            ' shows the table rows in another order.
+            row = CType(frmSaleSeek.DataGridViewOrder.CurrentRow.DataBoundItem, DataRowView).Row
             row.BeginEdit()
             row.Item("cusid") = Me.cusID.Text
             row.Item("orderID") = Me.id.Text
@@ -269,6 +275,7 @@ Public Class frmSale
             Me.Close()
         Catch ee As Exception
             MsgBox(ee.ToString)
+            frmSaleSeek.dsOrder.Tables("orders").RejectChanges()
 
         End Try
     End Sub
