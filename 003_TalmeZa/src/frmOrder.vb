@@ -10,8 +10,11 @@ Public Class frmOrder
         If flag = 0 Then
             Dim dr As DataRow
             ' flag 0 means Load has already appended and saved a placeholder order row, so leaving
-            ' without saving removes it again. This relies on that row still being the last one in
-            ' the orders table.
+            ' without saving removes it again, with any lines a failed save wrote for it. This
+            ' relies on that row still being the last one in the orders table.
+            Dim cmd As New OleDbCommand("delete from orderdetail where orderid=?", connDB)
+            cmd.Parameters.AddWithValue("?", id.Text)
+            cmd.ExecuteNonQuery()
             dr = frmCus.dsOrder.Tables("orders").Rows(frmCus.dsOrder.Tables("orders").Rows.Count - 1)
             dr.Delete()
             frmCus.daOrder.Update(frmCus.dsOrder, "orders")
@@ -27,6 +30,9 @@ Public Class frmOrder
         Dim strmon As String, strday As String, stah As String
         Dim oCmd As OleDbCommand
 
+        ' Stored amounts are read as Int16 below; the quantity spinner takes them all, not only
+        ' its default 0 to 100.
+        NumericUpDown2.Maximum = Int16.MaxValue
         If flag = 0 Then
             Me.Text = "新增订单"
             oCmd = New OleDbCommand
@@ -96,17 +102,18 @@ Public Class frmOrder
                 ' the exception is shown and loading continues with the fields read so far.
                 id.Text = frmCus.DataGridViewOrder.CurrentRow.Cells(0).Value
 
-                cusID.Text = frmCus.DataGridViewOrder.CurrentRow.Cells(1).Value
-                txtLinkman.Text = frmCus.DataGridViewOrder.CurrentRow.Cells(2).Value
-                txtPhone.Text = frmCus.DataGridViewOrder.CurrentRow.Cells(3).Value
-                txtMobile.Text = frmCus.DataGridViewOrder.CurrentRow.Cells(4).Value
-                txtAddress.Text = frmCus.DataGridViewOrder.CurrentRow.Cells(5).Value
-                txtPost.Text = frmCus.DataGridViewOrder.CurrentRow.Cells(6).Value
+                ' & "" shows an empty (Null) field as empty text instead of failing the conversion.
+                cusID.Text = frmCus.DataGridViewOrder.CurrentRow.Cells(1).Value & ""
+                txtLinkman.Text = frmCus.DataGridViewOrder.CurrentRow.Cells(2).Value & ""
+                txtPhone.Text = frmCus.DataGridViewOrder.CurrentRow.Cells(3).Value & ""
+                txtMobile.Text = frmCus.DataGridViewOrder.CurrentRow.Cells(4).Value & ""
+                txtAddress.Text = frmCus.DataGridViewOrder.CurrentRow.Cells(5).Value & ""
+                txtPost.Text = frmCus.DataGridViewOrder.CurrentRow.Cells(6).Value & ""
                 mydate = frmCus.DataGridViewOrder.CurrentRow.Cells(7).Value
                 DateTimePicker1.Value = New Date(mydate.Year, mydate.Month, mydate.Day, 0, 0, 0, 0)
 
-                ComboBoxState.Text = frmCus.DataGridViewOrder.CurrentRow.Cells(8).Value
-                txtRemark.Text = frmCus.DataGridViewOrder.CurrentRow.Cells(9).Value
+                ComboBoxState.Text = frmCus.DataGridViewOrder.CurrentRow.Cells(8).Value & ""
+                txtRemark.Text = frmCus.DataGridViewOrder.CurrentRow.Cells(9).Value & ""
             Catch ex As Exception
                 MsgBox(ex.ToString)
 
@@ -293,14 +300,16 @@ Public Class frmOrder
             Dim ycmd As New OleDbCommand
             Dim ysql As String
             ' Old detail lines are deleted and the ticked ones reinserted, with no transaction
-            ' around them. If an insert fails, the sub exits with only the lines inserted so far
-            ' and without updating the order header.
+            ' around them. If an insert fails, it is shown and the other lines are still written;
+            ' the header is then not updated and the form stays open, so saving again writes all
+            ' lines anew.
             ysql = "delete from orderdetail where orderid=?"
 
             ycmd.Connection = connDB
             ycmd.CommandText = ysql
             ycmd.Parameters.AddWithValue("?", id.Text)
             ycmd.ExecuteNonQuery()
+            Dim blnFailed As Boolean = False
 
             For i = 0 To Me.DataGridViewOrderDetail.Rows.Count - 1
 
@@ -326,12 +335,13 @@ Public Class frmOrder
 
                     Catch ex As Exception
                         MsgBox(ex.ToString)
-                        Exit Sub
+                        blnFailed = True
                     End Try
 
                 End If
 
             Next
+            If blnFailed Then Exit Sub
             Try
                 If flag = 0 Then
                     Dim dr As DataRow
@@ -352,9 +362,9 @@ Public Class frmOrder
                 Else
                     If flag = 1 Then
                         Dim dr As DataRow
-                        ' The grid's current row index is used as the table row index, so grid
-                        ' rows must stay in table order.
-                        dr = frmCus.dsOrder.Tables("orders").Rows(frmCus.DataGridViewOrder.CurrentRow.Index)
+                        ' The row behind the grid's current line, from which Load read the order;
+                        ' a sorted grid shows the table rows in another order.
+                        dr = CType(frmCus.DataGridViewOrder.CurrentRow.DataBoundItem, DataRowView).Row
                         dr.BeginEdit()
                         dr.Item("cusid") = frmCus.txtCusID.Text
                         dr.Item("orderID") = id.Text
@@ -377,6 +387,7 @@ Public Class frmOrder
                 Me.Close()
             Catch ex As Exception
                 MsgBox(ex.ToString)
+                frmCus.dsOrder.Tables("orders").RejectChanges()
             End Try
 
         Else
