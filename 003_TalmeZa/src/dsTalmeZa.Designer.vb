@@ -803,8 +803,8 @@ Public Class dsTalmeZa
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Function FindByorderID(ByVal orderID As String) As orderdetailRow
-            Return CType(Me.Rows.Find(New Object() {orderID}),orderdetailRow)
+        Public Function FindByid(ByVal id As Integer) As orderdetailRow
+            Return CType(Me.Rows.Find(New Object() {id}),orderdetailRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -857,12 +857,12 @@ Public Class dsTalmeZa
             MyBase.Columns.Add(Me.columndiscount)
             Me.columnamount = New Global.System.Data.DataColumn("amount", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnamount)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnorderID}, true))
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnid}, true))
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("orderdetailKey1", New Global.System.Data.DataColumn() {Me.columnid, Me.columnorderID}, false))
             Me.columnid.AutoIncrement = true
             Me.columnid.AllowDBNull = false
+            Me.columnid.Unique = true
             Me.columnorderID.AllowDBNull = false
-            Me.columnorderID.Unique = true
             Me.columnorderID.MaxLength = 50
             Me.columnserial.MaxLength = 50
             Me.columnname.MaxLength = 100
