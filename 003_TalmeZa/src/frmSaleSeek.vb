@@ -115,8 +115,11 @@ Public Class frmSaleSeek
     End Sub
 
     Private Sub 全部客户订单的报表ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 全部客户订单的报表ToolStripMenuItem.Click
+        ' sql is put back afterwards, so the searched-orders report still shows the search.
+        Dim searched As String = sql
         sql = "select orderid,cusid,linkman,telphone,mobile,address,postcode,addtime,state,remark  from orders  order by autotime asc"
         frmPRTOrder.ShowDialog()
+        sql = searched
     End Sub
 
     Private Sub 查询的客户订单报表ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 查询的客户订单报表ToolStripMenuItem.Click
