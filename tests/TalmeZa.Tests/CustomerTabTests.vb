@@ -253,6 +253,48 @@ Public Class CustomerTabTests
                    Ui.Click(cus.ToolStripMenuOrderDel)
                    Assert.Equal(0, CInt(Scalar("select (select count(*) from orders)+(select count(*) from orderdetail)")))
                    Assert.Equal({"删除这条销售记录同时会删除相关销售信息,确实要删除吗?"}, Ui.Messages)
+                   ' Two orders with an empty (Null) phone, the second with an amount above 100. Sorted by
+                   ' order number, descending, the first line is the second order: it shows all its
+                   ' fields, its amount goes into the quantity spinner, and the edit saves that order.
+                   Order(cus.ToolStripMenuOrderAdd, Sub(d) Tick(d, 0, 1, 10))
+                   Order(cus.ToolStripMenuOrderAdd, Sub(d) Tick(d, 1, 150, 10))
+                   Scalar("update orders set telphone=null, address='广州'")
+                   Ui.Raise(cus, "frmCus_Activated")
+                   cus.DataGridViewOrder.Sort(cus.DataGridViewOrder.Columns("orderID"), System.ComponentModel.ListSortDirection.Descending)
+                   Pick(cus.DataGridViewOrder, 0)
+                   Dim shown As String = "", spun As Object = Nothing
+                   Order(cus.ToolStripMenuOrderEdit, Sub(d)
+                                                         shown = d.txtAddress.Text & "|" & d.ComboBoxState.Text
+                                                         Try
+                                                             d.DataGridViewOrderDetail.CurrentCell = d.DataGridViewOrderDetail.Rows(1).Cells("amount")
+                                                             spun = d.NumericUpDown2.Value
+                                                         Catch ex As Exception
+                                                             spun = ex.Message
+                                                         End Try
+                                                         d.txtRemark.Text = "改"
+                                                     End Sub)
+                   Assert.Equal("广州|预录入", shown)
+                   Assert.Equal(150D, spun)
+                   Assert.Equal("改|广州,|广州", Scalar("select group_concat(remark||'|'||address) from (select * from orders order by orderID desc)"))
+                   ' A line the database refuses is shown, the lines after it are still written and the
+                   ' form stays open; left unsaved, the new order goes with the lines written for it.
+                   Scalar("insert into product(serial,name,unit,p_sale) values('P03','尺','把',5)")
+                   Scalar("create trigger t before insert on orderdetail when new.serial='P02' begin select raise(abort,'locked'); end")
+                   Dim written As String = "", stayed As Boolean = False
+                   Ui.OnDialog = Sub(f)
+                                     Dim d = DirectCast(f, TalmeZa.frmOrder)
+                                     For r As Integer = 0 To 2
+                                         Tick(d, r, 1, 10)
+                                     Next
+                                     Ui.Click(d.ButtonX1)
+                                     written = Scalar("select group_concat(serial) from (select serial from orderdetail where orderID=? order by serial)", d.id.Text) & ""
+                                     stayed = d.Visible
+                                 End Sub
+                   Ui.Click(cus.ToolStripMenuOrderAdd)
+                   Assert.Equal("P01,P03", written)
+                   Assert.True(stayed)
+                   Assert.Contains("locked", Ui.Messages.Last())
+                   Assert.Equal(0L, Scalar("select count(*) from orderdetail where orderID not in (select orderID from orders)"))
                End Sub)
     End Sub
 

@@ -232,9 +232,28 @@ Public Class SearchTests
                    Ui.OnDialog = Sub(d) rows = Report(d).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("serial")) & CStr(r("name"))).ToArray()
                    Ui.Click(f.全部产品的报表ToolStripMenuItem)
                    Assert.Equal({"P1螺栓", "P2螺母"}, rows)
+                   ' The searched-products report after it still shows the search.
+                   Ui.OnDialog = Sub(d) rows = Report(d).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("serial")) & CStr(r("name"))).ToArray()
+                   Ui.Click(f.查询的产品报表ToolStripMenuItem)
+                   Assert.Equal({"P2螺母"}, rows)
                    Ui.Click(f.ToolStripButton1)
                    Assert.Equal(0L, Scalar("select count(*) from product where serial='P2'"))
                    Assert.Empty(Col(f.DataGridViewProAll, "serial"))
+                   ' Sorted by serial, descending, the first line is P4, and 删除 deletes P4; a delete the
+                   ' database refuses is shown and the product stays listed.
+                   Scalar("insert into product(serial,name,addtime) values('P3','垫片','2024-01-01'),('P4','弹簧','2024-01-02')")
+                   f.ToolStripTextBox1.Text = ""
+                   Ui.Click(f.ToolStripButton3)
+                   f.DataGridViewProAll.Sort(f.DataGridViewProAll.Columns("serial"), System.ComponentModel.ListSortDirection.Descending)
+                   f.DataGridViewProAll.CurrentCell = f.DataGridViewProAll.Rows(0).Cells("name")
+                   Ui.Click(f.ToolStripButton1)
+                   Assert.Equal("P1,P3", Scalar("select group_concat(serial) from (select serial from product order by serial)"))
+                   Scalar("create trigger t before delete on product begin select raise(abort,'locked'); end")
+                   f.DataGridViewProAll.CurrentCell = f.DataGridViewProAll.Rows(0).Cells("name")
+                   Ui.Click(f.ToolStripButton1)
+                   Assert.Contains("locked", Ui.Messages.Last())
+                   Assert.Equal({"P3", "P1"}, Col(f.DataGridViewProAll, "serial"))
+                   Assert.Equal(2L, Scalar("select count(*) from product"))
                End Sub)
     End Sub
     <Fact>
@@ -260,6 +279,26 @@ Public Class SearchTests
                    Assert.Equal("True,2,16", line)
                    Assert.Equal("P1:2:8.0,P2:1:10.0", Scalar("select group_concat(serial||':'||amount||':'||discount) from (select * from orderdetail where orderID='D1' order by serial)"))
                    Assert.Equal("正在处理", Scalar("select state from orders where orderID='D1'"))
+                   ' The order report's typed data set holds both lines of D1.
+                   Dim typed As New TalmeZa.dsTalmeZa
+                   For Each serial In {"P1", "P2"}
+                       typed.orderdetail.Rows.Add(Nothing, "D1", serial)
+                   Next
+                   Assert.Equal(2, typed.orderdetail.Select("orderID='D1'").Length)
+                   ' A stored amount above 100 goes into the quantity spinner.
+                   Scalar("update orderdetail set amount=150 where orderID='D1' and serial='P1'")
+                   Dim spun As Object = Nothing
+                   Ui.OnDialog = Sub(d)
+                                     Dim g = DirectCast(d, frmSale).DataGridViewOrderDetail
+                                     Try
+                                         g.CurrentCell = g.Rows(0).Cells("amount")
+                                         spun = DirectCast(d, frmSale).NumericUpDown2.Value
+                                     Catch ex As Exception
+                                         spun = ex.Message
+                                     End Try
+                                 End Sub
+                   Ui.Click(f.ToolStripButton3)
+                   Assert.Equal(150D, spun)
                    f.ToolStripComboBox1.Text = "已完成"
                    Ui.Click(f.ToolStripButton1)
                    Assert.Equal({"D2"}, Col(f.DataGridViewOrder, "orderid"))
@@ -279,6 +318,10 @@ Public Class SearchTests
                    Ui.Click(f.全部客户订单的报表ToolStripMenuItem)
                    Assert.Equal({"2orders", "2orderDetail"}, withLines)
                    Assert.Equal({"2orderDetail"}, drilled)
+                   ' The searched-orders report after it still shows the search.
+                   Ui.OnDialog = Sub(d) orders = Report(d).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("orderid"))).ToArray()
+                   Ui.Click(f.查询的客户订单报表ToolStripMenuItem)
+                   Assert.Equal({"D2"}, orders)
                    ' Deleting an order deletes its lines too, as the question says.
                    f.ToolStripComboBox1.Text = "全部"
                    Ui.Click(f.ToolStripButton1)
@@ -287,6 +330,38 @@ Public Class SearchTests
                    Assert.Equal(0L, Scalar("select count(*) from orders where orderID='D1'"))
                    Assert.Equal(0L, Scalar("select count(*) from orderdetail"))
                    Assert.Equal({"删除这条销售记录同时会删除相关销售信息,确实要删除吗?"}, Ui.Messages)
+                   ' Sorted by order number, descending, the first line is D3: its edit saves D3, and its
+                   ' empty (Null) phone and mobile load with its other fields and lines.
+                   Scalar("insert into orders(orderID,cusid,linkman,address,addtime,state,remark,autotime) values('D3','C1','王五','广州','2024-03-03 00:00:00','已完成','','2024-03-03 10:00:00')")
+                   Ui.Click(f.ToolStripButton1)
+                   f.DataGridViewOrder.Sort(f.DataGridViewOrder.Columns("orderID"), System.ComponentModel.ListSortDirection.Descending)
+                   f.DataGridViewOrder.CurrentCell = f.DataGridViewOrder.Rows(0).Cells("orderID")
+                   Ui.OnDialog = Sub(d)
+                                     Dim s = DirectCast(d, frmSale)
+                                     If s.DataGridViewOrderDetail.Rows.Count > 0 Then s.DataGridViewOrderDetail.Rows(0).Cells(0).Value = True
+                                     s.txtRemark.Text = "改"
+                                     Ui.Click(s.ButtonX1)
+                                 End Sub
+                   Ui.Click(f.ToolStripButton3)
+                   Assert.Equal("王五||广州|已完成|改|1", Scalar("select linkman||'|'||ifnull(telphone,'')||'|'||address||'|'||state||'|'||remark||'|'||(select count(*) from orderdetail where orderID='D3') from orders where orderID='D3'"))
+                   Assert.Equal("李四||已完成", Scalar("select linkman||'|'||remark||'|'||state from orders where orderID='D2'"))
+                   ' A line the database refuses is shown, the lines after it are still written and the
+                   ' form stays open.
+                   Scalar("create trigger t before insert on orderdetail when new.serial='P1' begin select raise(abort,'locked'); end")
+                   Ui.Click(f.ToolStripButton1)
+                   f.DataGridViewOrder.CurrentCell = f.DataGridViewOrder.Rows(1).Cells("orderID")
+                   Dim written As String = "", stayed As Boolean = False
+                   Ui.OnDialog = Sub(d)
+                                     Dim s = DirectCast(d, frmSale)
+                                     s.DataGridViewOrderDetail.Rows(1).Cells(0).Value = True
+                                     Ui.Click(s.ButtonX1)
+                                     written = Scalar("select group_concat(serial) from orderdetail where orderID='D3'") & ""
+                                     stayed = s.Visible
+                                 End Sub
+                   Ui.Click(f.ToolStripButton3)
+                   Assert.Equal("P2", written)
+                   Assert.True(stayed)
+                   Assert.Contains("locked", Ui.Messages.Last())
                End Sub)
     End Sub
 
