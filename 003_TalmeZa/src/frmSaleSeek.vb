@@ -73,10 +73,11 @@ Public Class frmSaleSeek
                 dr = dsOrder.Tables("orders").Select("orderID='" & Replace(orderID, "'", "''") & "'")(0)
                 Dim cmdLines As New OleDbCommand("delete from orderdetail where orderID=?", connDB)
                 cmdLines.Parameters.AddWithValue("@orderID", dr("orderID"))
-                cmdLines.ExecuteNonQuery()
-                ' Delete only marks the row; Update then sends the generated DELETE for it.
+                ' Delete only marks the row; Update then sends the generated DELETE for it. The lines
+                ' go after it, so an order whose delete fails keeps its lines.
                 dr.Delete()
                 daOrder.Update(dsOrder, "orders")
+                cmdLines.ExecuteNonQuery()
             Catch ex As Exception
                 MsgBox(ex.Message)
                 dsOrder.Tables("orders").RejectChanges()

@@ -362,6 +362,13 @@ Public Class SearchTests
                    Assert.Equal("P2", written)
                    Assert.True(stayed)
                    Assert.Contains("locked", Ui.Messages.Last())
+                   ' An order whose delete the database refuses keeps its lines.
+                   Scalar("create trigger t2 before delete on orders begin select raise(abort,'locked'); end")
+                   f.DataGridViewOrder.CurrentCell = f.DataGridViewOrder.Rows(1).Cells("orderID")
+                   Ui.Click(f.ToolStripButton2)
+                   Assert.Contains("locked", Ui.Messages.Last())
+                   Assert.Equal({"D2", "D3"}, Col(f.DataGridViewOrder, "orderid"))
+                   Assert.Equal("P2", Scalar("select group_concat(serial) from orderdetail where orderID='D3'") & "")
                End Sub)
     End Sub
 
