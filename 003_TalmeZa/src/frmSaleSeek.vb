@@ -63,18 +63,24 @@ Public Class frmSaleSeek
     End Sub
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
+        ' Closing the question reactivates this window, and Activated binds the grid anew, which
+        ' moves its current row: the selected order is noted before asking and found again after.
+        Dim orderID As String = ""
+        If DataGridViewOrder.CurrentRow IsNot Nothing Then orderID = DataGridViewOrder.CurrentRow.Cells(0).Value
         If MsgBox("删除这条销售记录同时会删除相关销售信息,确实要删除吗?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "询问") = vbYes Then
             Try
                 Dim dr As DataRow
-                dr = CType(DataGridViewOrder.CurrentRow.DataBoundItem, DataRowView).Row
+                dr = dsOrder.Tables("orders").Select("orderID='" & Replace(orderID, "'", "''") & "'")(0)
                 Dim cmdLines As New OleDbCommand("delete from orderdetail where orderID=?", connDB)
                 cmdLines.Parameters.AddWithValue("@orderID", dr("orderID"))
-                cmdLines.ExecuteNonQuery()
-                ' Delete only marks the row; Update then sends the generated DELETE for it.
+                ' Delete only marks the row; Update then sends the generated DELETE for it. The lines
+                ' go after it, so an order whose delete fails keeps its lines.
                 dr.Delete()
                 daOrder.Update(dsOrder, "orders")
+                cmdLines.ExecuteNonQuery()
             Catch ex As Exception
-
+                MsgBox(ex.Message)
+                dsOrder.Tables("orders").RejectChanges()
             End Try
         End If
     End Sub
@@ -110,8 +116,11 @@ Public Class frmSaleSeek
     End Sub
 
     Private Sub 全部客户订单的报表ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 全部客户订单的报表ToolStripMenuItem.Click
+        ' sql is put back afterwards, so the searched-orders report still shows the search.
+        Dim searched As String = sql
         sql = "select orderid,cusid,linkman,telphone,mobile,address,postcode,addtime,state,remark  from orders  order by autotime asc"
         frmPRTOrder.ShowDialog()
+        sql = searched
     End Sub
 
     Private Sub 查询的客户订单报表ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 查询的客户订单报表ToolStripMenuItem.Click
