@@ -37,10 +37,10 @@ Public Class frmOrder
             Me.Text = "新增订单"
             oCmd = New OleDbCommand
             oCmd.Connection = connDB
-            ' Takes the last three characters of today's highest order ID and adds one. With no
-            ' order today, MAX is Null, the scalar is DBNull, its text is empty, and the sequence
-            ' starts at 001.
-            oCmd.CommandText = "SELECT right(max(orderid),3)+ 1 FROM orders where datediff('d',autotime,now())=0 "
+            ' Takes the highest sequence after the date part of today's order IDs, as a number,
+            ' and adds one. With no order today, MAX is Null, the scalar is DBNull, its text is
+            ' empty, and the sequence starts at 001.
+            oCmd.CommandText = "SELECT max(val(mid(orderid,8)))+ 1 FROM orders where datediff('d',autotime,now())=0 "
             Dim autoindex = oCmd.ExecuteScalar()
             Select Case Len(autoindex.ToString)
                 Case 0
