@@ -18,51 +18,51 @@ namespace USBPHONEBOXCTRLLib
         /// Each callback forwards its arguments to the stored delegate and does nothing when the
         /// delegate is null, which is the case for every event kind this sink was not created for.
         /// </summary>
-        public void OnComingCall(int a, System.DateTime b, string c, string d)
+        public void OnComingCall(int DeviceId, System.DateTime CallTime, string CallNumber, string CallName)
         {
             if (this.m_OnComingCallDelegate != null)
             {
-                this.m_OnComingCallDelegate(a, b, c, d);
+                this.m_OnComingCallDelegate(DeviceId, CallTime, CallNumber, CallName);
             }
         }
         
-        public void UsbPlug(int a, short b)
+        public void UsbPlug(int DeviceId, short PhoneStatus)
         {
             if (this.m_UsbPlugDelegate != null)
             {
-                this.m_UsbPlugDelegate(a, b);
+                this.m_UsbPlugDelegate(DeviceId, PhoneStatus);
             }
         }
         
-        public void UsbPhoneKeyPress(int a, short b)
+        public void UsbPhoneKeyPress(int DeviceId, short KeyCode)
         {
             if (this.m_UsbPhoneKeyPressDelegate != null)
             {
-                this.m_UsbPhoneKeyPressDelegate(a, b);
+                this.m_UsbPhoneKeyPressDelegate(DeviceId, KeyCode);
             }
         }
         
-        public void UsbPhoneEvent(int a, int b, int c)
+        public void UsbPhoneEvent(int DeviceId, int PhoneEventCode, int Param)
         {
             if (this.m_UsbPhoneEventDelegate != null)
             {
-                this.m_UsbPhoneEventDelegate(a, b, c);
+                this.m_UsbPhoneEventDelegate(DeviceId, PhoneEventCode, Param);
             }
         }
         
-        public void PhoneHandoff(int a)
+        public void PhoneHandoff(int DeviceId)
         {
             if (this.m_PhoneHandoffDelegate != null)
             {
-                this.m_PhoneHandoffDelegate(a);
+                this.m_PhoneHandoffDelegate(DeviceId);
             }
         }
         
-        public void Ring(int a)
+        public void Ring(int DeviceId)
         {
             if (this.m_RingDelegate != null)
             {
-                this.m_RingDelegate(a);
+                this.m_RingDelegate(DeviceId);
             }
         }
         
