@@ -85,17 +85,17 @@ namespace USBPHONEBOXCTRLLib
     internal sealed partial class _DUsbPhoneBoxCtrlEvents_EventProvider : USBPHONEBOXCTRLLib._DUsbPhoneBoxCtrlEvents_Event, System.IDisposable
     {
         /// <summary>
-        /// Looks up the connection point for the event interface by its GUID, given here as raw
-        /// bytes, and starts an empty sink list. Called only under the lock from an add_ method.
+        /// Looks up the connection point for the event interface by its GUID and starts an empty
+        /// sink list. Called only under the lock from an add_ method.
         /// </summary>
         private void Init()
         {
             System.Runtime.InteropServices.ComTypes.IConnectionPoint cp = null;
-            System.Guid g = new System.Guid(new byte[] { (byte)130, (byte)237, (byte)38, (byte)155, (byte)134, (byte)23, (byte)206, (byte)68, (byte)167, (byte)77, (byte)238, (byte)249, (byte)209, (byte)161, (byte)222, (byte)153 });
+            System.Guid g = typeof(USBPHONEBOXCTRLLib._DUsbPhoneBoxCtrlEvents).GUID;
             // FindConnectionPoint fails if the container does not expose this event interface; the
             // connection point stays null and the add that called Init fails too.
             this.m_ConnectionPointContainer.FindConnectionPoint(ref g, out cp);
-            this.m_ConnectionPoint = ((System.Runtime.InteropServices.ComTypes.IConnectionPoint)(cp));
+            this.m_ConnectionPoint = cp;
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
         
@@ -585,8 +585,8 @@ namespace USBPHONEBOXCTRLLib
     }
     
     /// <summary>
-    /// Outgoing event interface. Its GUID is the one Init builds from bytes, and the DispIds 1 to 6
-    /// are the ids the control uses to raise each event.
+    /// Outgoing event interface. Init looks up its connection point by this GUID, and the DispIds
+    /// 1 to 6 are the ids the control uses to raise each event.
     /// </summary>
     [System.Runtime.InteropServices.ComImport()]
     [System.Runtime.InteropServices.Guid("9B26ED82-1786-44CE-A74D-EEF9D1A1DE99")]
