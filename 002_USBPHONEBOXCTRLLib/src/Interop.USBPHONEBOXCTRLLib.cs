@@ -148,9 +148,7 @@ namespace USBPHONEBOXCTRLLib
                 {
                     int index = 0;
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (
-                    ; (index < count); 
-                    )
+                    while (index < count)
                     {
                         USBPHONEBOXCTRLLib._DUsbPhoneBoxCtrlEvents_SinkHelper eventSinkHelper = ((USBPHONEBOXCTRLLib._DUsbPhoneBoxCtrlEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
                         // Only the first helper whose delegate equals the handler is removed, so a
@@ -219,9 +217,7 @@ namespace USBPHONEBOXCTRLLib
                 {
                     int index = 0;
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (
-                    ; (index < count); 
-                    )
+                    while (index < count)
                     {
                         USBPHONEBOXCTRLLib._DUsbPhoneBoxCtrlEvents_SinkHelper eventSinkHelper = ((USBPHONEBOXCTRLLib._DUsbPhoneBoxCtrlEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
                         if (((eventSinkHelper.m_UsbPlugDelegate != null)
@@ -278,9 +274,7 @@ namespace USBPHONEBOXCTRLLib
                 {
                     int index = 0;
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (
-                    ; (index < count); 
-                    )
+                    while (index < count)
                     {
                         USBPHONEBOXCTRLLib._DUsbPhoneBoxCtrlEvents_SinkHelper eventSinkHelper = ((USBPHONEBOXCTRLLib._DUsbPhoneBoxCtrlEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
                         if (((eventSinkHelper.m_UsbPhoneKeyPressDelegate != null)
@@ -337,9 +331,7 @@ namespace USBPHONEBOXCTRLLib
                 {
                     int index = 0;
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (
-                    ; (index < count); 
-                    )
+                    while (index < count)
                     {
                         USBPHONEBOXCTRLLib._DUsbPhoneBoxCtrlEvents_SinkHelper eventSinkHelper = ((USBPHONEBOXCTRLLib._DUsbPhoneBoxCtrlEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
                         if (((eventSinkHelper.m_UsbPhoneEventDelegate != null)
@@ -396,9 +388,7 @@ namespace USBPHONEBOXCTRLLib
                 {
                     int index = 0;
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (
-                    ; (index < count); 
-                    )
+                    while (index < count)
                     {
                         USBPHONEBOXCTRLLib._DUsbPhoneBoxCtrlEvents_SinkHelper eventSinkHelper = ((USBPHONEBOXCTRLLib._DUsbPhoneBoxCtrlEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
                         if (((eventSinkHelper.m_PhoneHandoffDelegate != null)
@@ -455,9 +445,7 @@ namespace USBPHONEBOXCTRLLib
                 {
                     int index = 0;
                     int count = this.m_aEventSinkHelpers.Count;
-                    for (
-                    ; (index < count); 
-                    )
+                    while (index < count)
                     {
                         USBPHONEBOXCTRLLib._DUsbPhoneBoxCtrlEvents_SinkHelper eventSinkHelper = ((USBPHONEBOXCTRLLib._DUsbPhoneBoxCtrlEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
                         if (((eventSinkHelper.m_RingDelegate != null)
