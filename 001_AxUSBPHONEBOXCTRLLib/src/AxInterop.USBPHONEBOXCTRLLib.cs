@@ -222,8 +222,7 @@ namespace AxUSBPHONEBOXCTRLLib
             {
                 throw new AxHost.InvalidActiveXStateException("GetUsbPhoneHwVersion", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal = this.ocx.GetUsbPhoneHwVersion(deviceId);
-            return retVal;
+            return this.ocx.GetUsbPhoneHwVersion(deviceId);
         }
 
         public virtual string GetStatusString(int statuCode, int language)
@@ -232,8 +231,7 @@ namespace AxUSBPHONEBOXCTRLLib
             {
                 throw new AxHost.InvalidActiveXStateException("GetStatusString", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string retVal = this.ocx.GetStatusString(statuCode, language);
-            return retVal;
+            return this.ocx.GetStatusString(statuCode, language);
         }
 
         public virtual void HandFreeOn(int deviceId)
@@ -278,8 +276,7 @@ namespace AxUSBPHONEBOXCTRLLib
             {
                 throw new AxHost.InvalidActiveXStateException("GetPhoneStatus", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            short retVal = this.ocx.GetPhoneStatus(deviceId);
-            return retVal;
+            return this.ocx.GetPhoneStatus(deviceId);
         }
 
         public virtual string GetKeyCodeString(short keyCode, short language)
@@ -288,8 +285,7 @@ namespace AxUSBPHONEBOXCTRLLib
             {
                 throw new AxHost.InvalidActiveXStateException("GetKeyCodeString", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string retVal = this.ocx.GetKeyCodeString(keyCode, language);
-            return retVal;
+            return this.ocx.GetKeyCodeString(keyCode, language);
         }
 
         /// <summary>
@@ -311,8 +307,7 @@ namespace AxUSBPHONEBOXCTRLLib
             {
                 throw new AxHost.InvalidActiveXStateException("GetCurrentSelDevice", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal = this.ocx.GetCurrentSelDevice();
-            return retVal;
+            return this.ocx.GetCurrentSelDevice();
         }
 
         /// <summary>
@@ -325,8 +320,7 @@ namespace AxUSBPHONEBOXCTRLLib
             {
                 throw new AxHost.InvalidActiveXStateException("SetCurSetDevice", AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int retVal = this.ocx.SetCurSetDevice(deviceId);
-            return retVal;
+            return this.ocx.SetCurSetDevice(deviceId);
         }
 
         /// <summary>
