@@ -42,8 +42,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        Dim hascus As Boolean = False
-        Dim hasbought As Boolean = False
+        Dim hasTodayVisits As Boolean = False
+        Dim hasNearVisits As Boolean = False
         Dim hasbirthday As Boolean = False
 
         ToolStripStatusLabel5.Text = "操作:[" & gCzy & "] " & uname
@@ -122,7 +122,7 @@ Partial Public Class frmMain
             oDa.Fill(ds, "Today")
            
             If ds.Tables("Today").Rows.Count > 0 Then
-                hascus = True
+                hasTodayVisits = True
             End If
             With DataGridViewToday
                 .DataSource = ds.Tables("Today")
@@ -154,7 +154,7 @@ Partial Public Class frmMain
             oDa.SelectCommand = oCmd
             oDa.Fill(ds, "Near")
             If ds.Tables("Near").Rows.Count > 0 Then
-                hasbought = True
+                hasNearVisits = True
             End If
             With DataGridViewNear
                 .DataSource = ds.Tables("Near")
@@ -207,13 +207,13 @@ Partial Public Class frmMain
         oDr1.Close()
 
         ' set current title cluster
-        If hascus Then
+        If hasTodayVisits Then
             ' Priority is today's visits, then birthdays, then upcoming visits. ButtonItem1 is
             ' used only when all three are empty or their queries failed.
             ButtonItem2.Checked = True
         ElseIf hasbirthday Then
             ButtonItem4.Checked = True
-        ElseIf hasbought Then
+        ElseIf hasNearVisits Then
             ButtonItem3.Checked = True
         Else
             ButtonItem1.Checked = True
@@ -236,13 +236,13 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub LinkLabelBirthday_OnClick(ByVal sender As Object, ByVal e As EventArgs)
         ' Name holds the customer id set when the birthday links were built.
-        Dim claw As String = DirectCast(sender, LinkLabel).Name
+        Dim cusID As String = DirectCast(sender, LinkLabel).Name
         With frmCus
             .WindowState = FormWindowState.Maximized
             .MdiParent = Me
             .Show()
             .Activate()
-            .seekCusbyID(claw)
+            .seekCusbyID(cusID)
         End With
     End Sub
     

@@ -16,16 +16,16 @@ Partial Public Class frmMain
             Select Case aTag(1)
                 Case "N"
                     '新客户
-                    Dim gCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
-                    gCmd.Connection = connDB
-                    gCmd.CommandText = "SELECT cusid from tellog where id=?"
-                    gCmd.Parameters.AddWithValue("@id", CLng(aTag(0)))
-                    Dim aResultTemp As OleDbDataReader
-                    aResultTemp = gCmd.ExecuteReader()
-                    If aResultTemp.Read Then
+                    Dim cmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
+                    cmd.Connection = connDB
+                    cmd.CommandText = "SELECT cusid from tellog where id=?"
+                    cmd.Parameters.AddWithValue("@id", CLng(aTag(0)))
+                    Dim reader As OleDbDataReader
+                    reader = cmd.ExecuteReader()
+                    If reader.Read Then
                         ' Still unmatched: open a blank customer form carrying the number and the
                         ' log id, so the new customer can be tied to this call.
-                        If aResultTemp(0) = "N" Then
+                        If reader(0) = "N" Then
                             With frmCus
                                 .WindowState = FormWindowState.Maximized
                                 .MdiParent = Me
@@ -42,25 +42,25 @@ Partial Public Class frmMain
                                 .MdiParent = Me
                                 .Show()
                                 .Activate()
-                                .seekCusbyID(aResultTemp(0))
+                                .seekCusbyID(reader(0))
                             End With
                         End If
-                        aResultTemp.Close()
+                        reader.Close()
 
                         Exit Sub
                     End If
                 Case "M"
                     '重号客户
-                    Dim gCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
-                    gCmd.Connection = connDB
-                    gCmd.CommandText = "SELECT cusid from tellog where id=?"
-                    gCmd.Parameters.AddWithValue("@id", CLng(aTag(0)))
-                    Dim aResultTemp As OleDbDataReader
-                    aResultTemp = gCmd.ExecuteReader()
-                    If aResultTemp.Read Then
+                    Dim cmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
+                    cmd.Connection = connDB
+                    cmd.CommandText = "SELECT cusid from tellog where id=?"
+                    cmd.Parameters.AddWithValue("@id", CLng(aTag(0)))
+                    Dim reader As OleDbDataReader
+                    reader = cmd.ExecuteReader()
+                    If reader.Read Then
                         ' Still ambiguous: hand the number and log id to the duplicate chooser
                         ' again.
-                        If aResultTemp(0) = "M" Then
+                        If reader(0) = "M" Then
                             strTelcode = strTel
                             strTelcodeLogID = aTag(0)
                             frmMulCus.ShowDialog()
@@ -71,10 +71,10 @@ Partial Public Class frmMain
                                 .MdiParent = Me
                                 .Show()
                                 .Activate()
-                                .seekCusbyID(aResultTemp(0))
+                                .seekCusbyID(reader(0))
                             End With
                         End If
-                        aResultTemp.Close()
+                        reader.Close()
 
                         Exit Sub
                     End If
@@ -101,8 +101,8 @@ Partial Public Class frmMain
 
 
     Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
-        Dim cino As Long
-        cino = AxUsbPhoneBoxCtrl1.GetCurrentSelDevice()
+        Dim deviceID As Long
+        deviceID = AxUsbPhoneBoxCtrl1.GetCurrentSelDevice()
 
         ' Both checks come before any database write, so a call that cannot be placed leaves no
         ' log row.
@@ -119,24 +119,24 @@ Partial Public Class frmMain
         Try
             Dim strTel As String
             Dim code_sql As String
-            Dim repeate As Short
+            Dim matchCount As Short
             Dim logid, logidM As String
             strTel = txtTelcode.Text
             ' Both sides of the number are wildcards, so this is a substring match: "1234" also
             ' finds a customer whose phone is "0101234567". The row count then picks the path
             ' below: 0 new, 1 existing, more than 1 duplicate.
             code_sql = "select id,name from customer  where phone like ? or mobile  like ?"
-            Dim cus As OleDbDataAdapter = New OleDbDataAdapter
+            Dim da As OleDbDataAdapter = New OleDbDataAdapter
             Dim ds As DataSet = New DataSet
             Dim objcmdDispRec As OleDb.OleDbCommand = New OleDb.OleDbCommand
             objcmdDispRec = New OleDb.OleDbCommand(code_sql, connDB)
             objcmdDispRec.Parameters.AddWithValue("@phone", "%" & strTel & "%")
             objcmdDispRec.Parameters.AddWithValue("@mobile", "%" & strTel & "%")
-            cus.SelectCommand = objcmdDispRec
-            cus.Fill(ds, "cus")
-            repeate = 0
-            repeate = ds.Tables("cus").Rows.Count
-            Select Case repeate
+            da.SelectCommand = objcmdDispRec
+            da.Fill(ds, "cus")
+            matchCount = 0
+            matchCount = ds.Tables("cus").Rows.Count
+            Select Case matchCount
                 Case 0
                     '新客户
                     logid = insertDbTellog(strTel, "N", 1)
@@ -177,10 +177,10 @@ Partial Public Class frmMain
 
             ' Dialling runs only after the lookup and logging succeeded; any exception above skips
             ' it.
-            AxUsbPhoneBoxCtrl1.HandFreeOff(cino)
-            AxUsbPhoneBoxCtrl1.HandFreeOn(cino)
+            AxUsbPhoneBoxCtrl1.HandFreeOff(deviceID)
+            AxUsbPhoneBoxCtrl1.HandFreeOn(deviceID)
             ' The length passed is the character count, including any * or # keyed in.
-            AxUsbPhoneBoxCtrl1.DialNumber(cino, strTel, strTel.Length)
+            AxUsbPhoneBoxCtrl1.DialNumber(deviceID, strTel, strTel.Length)
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
         End Try
@@ -191,9 +191,9 @@ Partial Public Class frmMain
     ''' Hangs up by switching hands-free off on the currently selected device.
     ''' </summary>
     Private Sub ButtonX3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX3.Click
-        Dim cino As Long
-        cino = AxUsbPhoneBoxCtrl1.GetCurrentSelDevice()
-        AxUsbPhoneBoxCtrl1.HandFreeOff(cino)
+        Dim deviceID As Long
+        deviceID = AxUsbPhoneBoxCtrl1.GetCurrentSelDevice()
+        AxUsbPhoneBoxCtrl1.HandFreeOff(deviceID)
 
     End Sub
 
@@ -262,25 +262,25 @@ Partial Public Class frmMain
         Dim logid As Long = 0
         Try
 
-            Dim inV As String = "insert into tellog(telcode,cusid,ctype,userID) values(?,?,?,?)"
-            Dim nl As OleDb.OleDbCommand = New OleDb.OleDbCommand
-            nl = New OleDb.OleDbCommand(inV, connDB)
-            nl.Parameters.AddWithValue("@telcode", strTel)
-            nl.Parameters.AddWithValue("@cusid", strCusID)
-            nl.Parameters.AddWithValue("@ctype", cctype)
+            Dim insertSql As String = "insert into tellog(telcode,cusid,ctype,userID) values(?,?,?,?)"
+            Dim insertCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
+            insertCmd = New OleDb.OleDbCommand(insertSql, connDB)
+            insertCmd.Parameters.AddWithValue("@telcode", strTel)
+            insertCmd.Parameters.AddWithValue("@cusid", strCusID)
+            insertCmd.Parameters.AddWithValue("@ctype", cctype)
             ' Concatenating with "" stores an empty string when gCzy is Nothing.
-            nl.Parameters.AddWithValue("@userID", gCzy & "")
-            nl.ExecuteNonQuery()
+            insertCmd.Parameters.AddWithValue("@userID", gCzy & "")
+            insertCmd.ExecuteNonQuery()
 
-            Dim gCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
-            gCmd.Connection = connDB
-            gCmd.CommandText = "SELECT max(id) from tellog"
-            Dim aResultTemp As OleDbDataReader
-            aResultTemp = gCmd.ExecuteReader()
-            If aResultTemp.Read Then
-                logid = aResultTemp(0)
+            Dim cmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
+            cmd.Connection = connDB
+            cmd.CommandText = "SELECT max(id) from tellog"
+            Dim reader As OleDbDataReader
+            reader = cmd.ExecuteReader()
+            If reader.Read Then
+                logid = reader(0)
             End If
-            aResultTemp.Close()
+            reader.Close()
         Catch ex As Exception
             MessageBox.Show("电话清单出错")
         End Try
@@ -289,16 +289,16 @@ Partial Public Class frmMain
 
     End Function
     Public Sub insertItemtel(ByVal strTel As String, ByVal strTellogid As String, ByVal strCusid As String, ByVal Index As Short)
-        Dim l1 As ListViewItem = New ListViewItem
-        l1.Text = strTel
+        Dim telItem As ListViewItem = New ListViewItem
+        telItem.Text = strTel
         ' The tag is "logid+cusid", for example "57+N". telphoneIncus splits it on '+' and treats
         ' the second part as N (no matching customer), M (several matching customers) or a
         ' customer id.
-        l1.Tag = strTellogid + "+" + strCusid
-        l1.SubItems.Add(Format(Now(), "MM/dd HH:mm"))
-        l1.ImageIndex = Index
+        telItem.Tag = strTellogid + "+" + strCusid
+        telItem.SubItems.Add(Format(Now(), "MM/dd HH:mm"))
+        telItem.ImageIndex = Index
         ' Inserting at index 0 keeps the newest call at the top.
-        lsvAllTel.Items.Insert(0, l1)
+        lsvAllTel.Items.Insert(0, telItem)
     End Sub
     ''' <summary>
     ''' Rebuilds the tree as root, then groups (newest id first), then their customers. A customer
@@ -319,33 +319,33 @@ Partial Public Class frmMain
             nodTree.ImageIndex = 0
             nodTree.SelectedImageIndex = 0
             Me.TreeViewCus.Nodes.Add(nodTree)
-            Dim gCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
-            gCmd.Connection = connDB
-            gCmd.CommandText = "SELECT cname from cgroup order by id desc"
-            Dim aResultTemp1 As OleDbDataReader
-            aResultTemp1 = gCmd.ExecuteReader
-            While aResultTemp1.Read
+            Dim groupCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
+            groupCmd.Connection = connDB
+            groupCmd.CommandText = "SELECT cname from cgroup order by id desc"
+            Dim groupReader As OleDbDataReader
+            groupReader = groupCmd.ExecuteReader
+            While groupReader.Read
                 Dim nodTreeGroup As TreeNode = New TreeNode
                 nodTreeGroup.Tag = "group"
-                nodTreeGroup.Text = Trim(aResultTemp1(0))
+                nodTreeGroup.Text = Trim(groupReader(0))
                 nodTreeGroup.ImageIndex = 8
                 nodTreeGroup.SelectedImageIndex = 1
                 nodTree.Nodes.Add(nodTreeGroup)
-                Dim nCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
-                Dim nResultTemp2 As OleDbDataReader = Nothing
+                Dim cusCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
+                Dim cusReader As OleDbDataReader = Nothing
                 Dim g_sql As String = "select id ,name  from customer where cgroup=? order by id asc"
-                nCmd = New OleDb.OleDbCommand(g_sql, connDB)
-                nCmd.Parameters.AddWithValue("@cgroup", aResultTemp1(0))
-                nResultTemp2 = nCmd.ExecuteReader
-                While nResultTemp2.Read
+                cusCmd = New OleDb.OleDbCommand(g_sql, connDB)
+                cusCmd.Parameters.AddWithValue("@cgroup", groupReader(0))
+                cusReader = cusCmd.ExecuteReader
+                While cusReader.Read
                     Dim nodTreeItem As TreeNode = New TreeNode
-                    nodTreeItem.Tag = Trim(nResultTemp2(0))
-                    nodTreeItem.Text = Trim(nResultTemp2(1))
+                    nodTreeItem.Tag = Trim(cusReader(0))
+                    nodTreeItem.Text = Trim(cusReader(1))
                     nodTreeItem.ImageIndex = 0
                     nodTreeItem.SelectedImageIndex = 2
                     nodTreeGroup.Nodes.Add(nodTreeItem)
                 End While
-                nResultTemp2.Close()
+                cusReader.Close()
             End While
 
             If TreeViewCus.Nodes.Count > 0 Then
@@ -353,7 +353,7 @@ Partial Public Class frmMain
             End If
 
             ’展开根结点
-            aResultTemp1.Close()
+            groupReader.Close()
 
         Catch ex As Exception
             MessageBox.Show("树形客户出错")
@@ -491,19 +491,19 @@ Partial Public Class frmMain
             ' groups. Item Name holds the group id, but the click handler writes the Text, the
             ' group name, because customers link by name.
             Me.ToolStripMenuItemCusIDMove.DropDownItems.Clear()
-            Dim gCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
-            gCmd.Connection = connDB
-            gCmd.CommandText = "SELECT id,cname from cgroup order by id desc"
-            Dim aResultTemp1 As OleDbDataReader
-            aResultTemp1 = gCmd.ExecuteReader
-            While aResultTemp1.Read
+            Dim cmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
+            cmd.Connection = connDB
+            cmd.CommandText = "SELECT id,cname from cgroup order by id desc"
+            Dim groupReader As OleDbDataReader
+            groupReader = cmd.ExecuteReader
+            While groupReader.Read
                 Dim ItemMove As New ToolStripMenuItem
-                ItemMove.Name = aResultTemp1(0)
-                ItemMove.Text = aResultTemp1(1)
+                ItemMove.Name = groupReader(0)
+                ItemMove.Text = groupReader(1)
                 Me.ToolStripMenuItemCusIDMove.DropDownItems.Add(ItemMove)
                 AddHandler ItemMove.Click, AddressOf ToolStripMenuItemCusID_OnClick
             End While
-            aResultTemp1.Close()
+            groupReader.Close()
             With frmCus
                 .WindowState = FormWindowState.Maximized
                 .MdiParent = Me
