@@ -343,9 +343,8 @@ Partial Public Class frmMain
                                   " mobile  like ?"
             Dim oDa As New OleDbDataAdapter
             Dim ds As New DataSet
-            Dim oCmd As New OleDbCommand
+            Dim oCmd As New OleDbCommand(strsql, connDB)
 
-            oCmd = New OleDbCommand(strsql, connDB)
             ' The number is wrapped in % on both sides, so any phone or mobile containing it
             ' matches. For example, 8888 matches 02088881234. An empty (withheld) caller number
             ' is passed as Null, which matches no customer.
@@ -353,8 +352,7 @@ Partial Public Class frmMain
             oCmd.Parameters.AddWithValue("?", IIf(tel = "", DBNull.Value, "%" & lblTelephone.Text & "%"))
             oDa.SelectCommand = oCmd
             oDa.Fill(ds, "cus")
-            Dim custcount As Short = 0
-            custcount = ds.Tables("cus").Rows.Count
+            Dim custcount As Short = ds.Tables("cus").Rows.Count
             ' The count is capped at 4 only to choose a layout. rd still receives every matching
             ' row.
             If custcount > 4 Then
@@ -455,8 +453,7 @@ Partial Public Class frmMain
                     ' Takes the tellog id part of the Tag built in frmMain_Load.
                     strsql = "delete from tellog where id=" & lsvAllTel.SelectedItems(0).Tag.ToString.Split("+")(0)
 
-                    Dim oCmd As New OleDbCommand()
-                    oCmd = New OleDbCommand(strsql, connDB)
+                    Dim oCmd As New OleDbCommand(strsql, connDB)
                     oCmd.ExecuteNonQuery()
                     ' The row is removed from the list only after the delete succeeds. On an
                     ' exception it stays.

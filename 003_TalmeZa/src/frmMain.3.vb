@@ -128,13 +128,11 @@ Partial Public Class frmMain
             code_sql = "select id,name from customer  where phone like ? or mobile  like ?"
             Dim da As OleDbDataAdapter = New OleDbDataAdapter
             Dim ds As DataSet = New DataSet
-            Dim objcmdDispRec As OleDb.OleDbCommand = New OleDb.OleDbCommand
-            objcmdDispRec = New OleDb.OleDbCommand(code_sql, connDB)
+            Dim objcmdDispRec As OleDb.OleDbCommand = New OleDb.OleDbCommand(code_sql, connDB)
             objcmdDispRec.Parameters.AddWithValue("@phone", "%" & strTel & "%")
             objcmdDispRec.Parameters.AddWithValue("@mobile", "%" & strTel & "%")
             da.SelectCommand = objcmdDispRec
             da.Fill(ds, "cus")
-            matchCount = 0
             matchCount = ds.Tables("cus").Rows.Count
             Select Case matchCount
                 Case 0
@@ -263,8 +261,7 @@ Partial Public Class frmMain
         Try
 
             Dim insertSql As String = "insert into tellog(telcode,cusid,ctype,userID) values(?,?,?,?)"
-            Dim insertCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
-            insertCmd = New OleDb.OleDbCommand(insertSql, connDB)
+            Dim insertCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand(insertSql, connDB)
             insertCmd.Parameters.AddWithValue("@telcode", strTel)
             insertCmd.Parameters.AddWithValue("@cusid", strCusID)
             insertCmd.Parameters.AddWithValue("@ctype", cctype)
@@ -331,12 +328,10 @@ Partial Public Class frmMain
                 nodTreeGroup.ImageIndex = 8
                 nodTreeGroup.SelectedImageIndex = 1
                 nodTree.Nodes.Add(nodTreeGroup)
-                Dim cusCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
-                Dim cusReader As OleDbDataReader = Nothing
                 Dim g_sql As String = "select id ,name  from customer where cgroup=? order by id asc"
-                cusCmd = New OleDb.OleDbCommand(g_sql, connDB)
+                Dim cusCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand(g_sql, connDB)
                 cusCmd.Parameters.AddWithValue("@cgroup", groupReader(0))
-                cusReader = cusCmd.ExecuteReader
+                Dim cusReader As OleDbDataReader = cusCmd.ExecuteReader
                 While cusReader.Read
                     Dim nodTreeItem As TreeNode = New TreeNode
                     nodTreeItem.Tag = Trim(cusReader(0))
@@ -417,8 +412,7 @@ Partial Public Class frmMain
                 If e.Node.Text = "请输入分组名称" Or e.Node.Text = "未分类" Then
                     Dim strSql As String = "insert into cgroup(cname) values(?)"
                     Try
-                        Dim objNewCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
-                        objNewCmd = New OleDb.OleDbCommand(strSql, connDB)
+                        Dim objNewCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand(strSql, connDB)
                         objNewCmd.Parameters.AddWithValue("@cname", e.Label)
                         objNewCmd.ExecuteNonQuery()
                     Catch ex As Exception
@@ -427,8 +421,7 @@ Partial Public Class frmMain
                 Else
                     Dim usql As String = "update cgroup  set cname=?  where cname=?"
                     Try
-                        Dim objCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
-                        objCmd = New OleDb.OleDbCommand(usql, connDB)
+                        Dim objCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand(usql, connDB)
                         objCmd.Parameters.AddWithValue("@newname", e.Label)
                         objCmd.Parameters.AddWithValue("@oldname", e.Node.Text)
                         objCmd.ExecuteNonQuery()
@@ -441,8 +434,7 @@ Partial Public Class frmMain
                 If e.Node.GetNodeCount(False) <> 0 Then
                     Dim csql = "update customer set cgroup =? where cgroup=?"
                     Try
-                        Dim ItemCommand As OleDb.OleDbCommand = New OleDb.OleDbCommand
-                        ItemCommand = New OleDb.OleDbCommand(csql, connDB)
+                        Dim ItemCommand As OleDb.OleDbCommand = New OleDb.OleDbCommand(csql, connDB)
                         ItemCommand.Parameters.AddWithValue("@newgroup", e.Label)
                         ItemCommand.Parameters.AddWithValue("@oldgroup", e.Node.Text)
                         ItemCommand.ExecuteNonQuery()
@@ -522,8 +514,7 @@ Partial Public Class frmMain
             If TreeViewCus.SelectedNode.Parent.Text <> CType(sender, ToolStripMenuItem).Text Then
                 Try
                     Dim csql = "update customer set cgroup =? where id=?"
-                    Dim ItemMoveCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
-                    ItemMoveCmd = New OleDb.OleDbCommand(csql, connDB)
+                    Dim ItemMoveCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand(csql, connDB)
                     ItemMoveCmd.Parameters.AddWithValue("@cgroup", CType(sender, ToolStripMenuItem).Text)
                     ItemMoveCmd.Parameters.AddWithValue("@id", CType(TreeViewCus.SelectedNode.Tag, String))
                     ItemMoveCmd.ExecuteNonQuery()
@@ -558,8 +549,7 @@ Partial Public Class frmMain
         If TreeViewCus.SelectedNode.Text <> "未分类" Then
             Try
                 Dim csql = "delete from cgroup where cname=?"
-                Dim GroupDelCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
-                GroupDelCmd = New OleDb.OleDbCommand(csql, connDB)
+                Dim GroupDelCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand(csql, connDB)
                 GroupDelCmd.Parameters.AddWithValue("@cname", TreeViewCus.SelectedNode.Text)
                 GroupDelCmd.ExecuteNonQuery()
 
@@ -573,8 +563,7 @@ Partial Public Class frmMain
         If TreeViewCus.SelectedNode.GetNodeCount(False) > 0 Then
             Try
                 Dim csql = "update customer set cgroup ='未分类' where cgroup=?"
-                Dim ItemCommand As OleDb.OleDbCommand = New OleDb.OleDbCommand
-                ItemCommand = New OleDb.OleDbCommand(csql, connDB)
+                Dim ItemCommand As OleDb.OleDbCommand = New OleDb.OleDbCommand(csql, connDB)
                 ItemCommand.Parameters.AddWithValue("@cgroup", TreeViewCus.SelectedNode.Text)
                 ItemCommand.ExecuteNonQuery()
                 createCusTree()
