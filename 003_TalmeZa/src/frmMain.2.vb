@@ -353,8 +353,8 @@ Partial Public Class frmMain
             oDa.SelectCommand = oCmd
             oDa.Fill(ds, "cus")
             Dim custcount As Short = ds.Tables("cus").Rows.Count
-            ' The count is capped at 4 only to choose a layout. rd still receives every matching
-            ' row.
+            ' The count is capped at 4 only to choose a layout. ListCustomers still receives every
+            ' matching row.
             If custcount > 4 Then
                 custcount = 4
             End If
@@ -362,19 +362,19 @@ Partial Public Class frmMain
             Select Case custcount
                 ' Zero and one match share ListView1, so an unknown caller still gets the pop-up.
                 Case 0, 1
-                    frmScroll.rd(ds.Tables("cus"), tel, frmScroll.ListView1, frmScroll.ImageList1)
+                    frmScroll.ListCustomers(ds.Tables("cus"), tel, frmScroll.ListView1, frmScroll.ImageList1)
                     frmScroll.ListView1.Visible = True
 
                 Case 2
-                    frmScroll.rd(ds.Tables("cus"), tel, frmScroll.ListView2, frmScroll.ImageList2)
+                    frmScroll.ListCustomers(ds.Tables("cus"), tel, frmScroll.ListView2, frmScroll.ImageList2)
                     frmScroll.ListView2.Visible = True
 
                 Case 3
-                    frmScroll.rd(ds.Tables("cus"), tel, frmScroll.ListView3, frmScroll.ImageList3)
+                    frmScroll.ListCustomers(ds.Tables("cus"), tel, frmScroll.ListView3, frmScroll.ImageList3)
                     frmScroll.ListView3.Visible = True
 
                 Case Else
-                    frmScroll.rd(ds.Tables("cus"), tel, frmScroll.ListView4, frmScroll.ImageList4)
+                    frmScroll.ListCustomers(ds.Tables("cus"), tel, frmScroll.ListView4, frmScroll.ImageList4)
                     frmScroll.ListView4.Visible = True
             End Select
 

@@ -60,47 +60,47 @@ Public Class frmScrollWin
     ''' Columns 0 and 1 of the table are taken as customer id and name. Each call writes exactly one
     ''' log row, even when several customers match.
     ''' </summary>
-    Public Sub rd(ByVal drdrDB As DataTable, ByVal strTel As String, ByVal lv As System.Windows.Forms.ListView, ByVal ig As System.Windows.Forms.ImageList)
+    Public Sub ListCustomers(ByVal cusTable As DataTable, ByVal strTel As String, ByVal lv As System.Windows.Forms.ListView, ByVal ig As System.Windows.Forms.ImageList)
         '读数据库
         Dim r As Int16 = 0  '读数据库的下标
         lv.LargeImageList = ig  '设置图标索引列表
         lv.View = View.LargeIcon
-        Select Case drdrDB.Rows.Count
+        Select Case cusTable.Rows.Count
             Case 0 '如果是没有该客户 数据库增加电话号码 将客户添加在listview 控件中
-                Dim intTellog As Object
-                intTellog = frmMain.insertDbTellog(strTel, "N", 0) '插入数据库
+                Dim tellogID As Object
+                tellogID = frmMain.insertDbTellog(strTel, "N", 0) '插入数据库
                 Dim item As New ListViewItem
                 item.Text = "新客户"
                 ' A tag of "0" marks a new caller. ListView1 checks for it to open a blank record.
                 item.Tag = "0" '设置为0 (未建立客户资料记录)
                 ' SubItems(1) carries the log id, which ListView1 copies into the blank record.
-                item.SubItems.Add(intTellog)
+                item.SubItems.Add(tellogID)
                 item.ImageIndex = 0
                 lv.Items.Add(item)
                 '写入xml文件
-                frmMain.insertItemtel(strTel, intTellog, "N", 0)
+                frmMain.insertItemtel(strTel, tellogID, "N", 0)
 
             Case 1 '如果是只有一个客户 将客户添加在listview 控件中
-                Dim intTellog2 As Object
-                intTellog2 = frmMain.insertDbTellog(strTel, drdrDB.Rows(0).Item(0), 0) '插入数据库
+                Dim tellogID2 As Object
+                tellogID2 = frmMain.insertDbTellog(strTel, cusTable.Rows(0).Item(0), 0) '插入数据库
                 Dim item2 As New ListViewItem
-                item2.Text = drdrDB.Rows(0).Item(1)
-                item2.Tag = drdrDB.Rows(0).Item(0) '记录客户编号
-                item2.SubItems.Add(intTellog2) '增加对应到tellog表的id
+                item2.Text = cusTable.Rows(0).Item(1)
+                item2.Tag = cusTable.Rows(0).Item(0) '记录客户编号
+                item2.SubItems.Add(tellogID2) '增加对应到tellog表的id
                 item2.ImageIndex = 0
                 lv.Items.Add(item2)
                 '写入xml文件
-                frmMain.insertItemtel(strTel, intTellog2, drdrDB.Rows(0).Item(0), 0)
+                frmMain.insertItemtel(strTel, tellogID2, cusTable.Rows(0).Item(0), 0)
             ' Every matching customer shares the same log id, logged as "M".
             Case Else  '如果数据库有多个客户 
-                Dim intTellogM As Object
-                intTellogM = frmMain.insertDbTellog(strTel, "M", 0) '插入数据库
-                frmMain.insertItemtel(strTel, intTellogM, "M", 0)  '写入xml文件
-                For r = 0 To drdrDB.Rows.Count - 1
+                Dim tellogIDM As Object
+                tellogIDM = frmMain.insertDbTellog(strTel, "M", 0) '插入数据库
+                frmMain.insertItemtel(strTel, tellogIDM, "M", 0)  '写入xml文件
+                For r = 0 To cusTable.Rows.Count - 1
                     Dim item3 As New ListViewItem
-                    item3.Text = drdrDB.Rows(r).Item(1)
-                    item3.Tag = drdrDB.Rows(r).Item(0) '记录客户编号
-                    item3.SubItems.Add(intTellogM)
+                    item3.Text = cusTable.Rows(r).Item(1)
+                    item3.Tag = cusTable.Rows(r).Item(0) '记录客户编号
+                    item3.SubItems.Add(tellogIDM)
                     item3.ImageIndex = 0
                     lv.Items.Add(item3)
                 Next
