@@ -12,8 +12,7 @@ Public Class frmMulCus
         Me.txtTellogID.Text = frmMain.strTelcodeLogID
         str = "select id,name from customer  " & _
          "where phone like ? or mobile  like ?"
-        Dim cmd As New OleDbCommand
-        cmd = New OleDbCommand(str, connDB)
+        Dim cmd As New OleDbCommand(str, connDB)
         ' OleDb binds ? by position, so the pattern is added once for phone and once for mobile.
         ' The % on both ends makes 1234 match 0101234567.
         cmd.Parameters.AddWithValue("?", "%" & strTelcode & "%")
@@ -32,8 +31,7 @@ Public Class frmMulCus
 
 
             Dim str As String = "update tellog set cusid=? where  id=?"
-            Dim cmd As New OleDbCommand
-            cmd = New OleDbCommand(str, connDB)
+            Dim cmd As New OleDbCommand(str, connDB)
             cmd.Parameters.AddWithValue("?", DataGridView1.CurrentRow.Cells(0).Value & "")
             ' An empty log id makes CLng throw, as does no current row above; the error is shown
             ' and the form stays open, the call not yet tied to a customer.

@@ -13,10 +13,8 @@ Public Class frmSetup
         Me.DataGridViewManager.Columns.Clear()
 
         Dim sqlstr As String
-        Dim myReader As OleDbDataReader
         Dim myCommand As OleDbCommand
         Try
-            sqlstr = ""
             sqlstr = "select czy ,pass,uname,telphone,email,address,market from manager  order by czy asc"
             myCommand = New OleDbCommand(sqlstr, connDB)
             ' Reset drops the previous tables and columns so that reloading the form does not add
@@ -87,7 +85,6 @@ Public Class frmSetup
             Dim cm As OleDbCommand
             Dim vi As Int16
             Try
-                cm = New OleDbCommand
                 ' OLE DB parameters bind by position, not by name, so the AddWithValue calls must
                 ' follow the order of the ? marks. 公司名称 is never written here.
                 Dim cmdText As String = "update company set  联系电话=?,公司网址=?,公司地址=? where id=1"

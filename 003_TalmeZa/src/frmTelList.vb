@@ -130,8 +130,7 @@ Public Class frmTelList
 
                 Try
                     Dim strsql As String = "delete from tellog where id=?"
-                    Dim comm As OleDbCommand = New OleDbCommand
-                    comm = New OleDbCommand(strsql, connDB)
+                    Dim comm As OleDbCommand = New OleDbCommand(strsql, connDB)
                     comm.Parameters.AddWithValue("@id", ListView1.SelectedItems(0).Tag)
                     comm.ExecuteNonQuery()
                     ListView1.Items.Remove(ListView1.SelectedItems(0))
@@ -150,8 +149,7 @@ Public Class frmTelList
 
                 Try
                     Dim strsql As String = "delete from tellog where id=?"
-                    Dim comm As OleDbCommand = New OleDbCommand
-                    comm = New OleDbCommand(strsql, connDB)
+                    Dim comm As OleDbCommand = New OleDbCommand(strsql, connDB)
                     comm.Parameters.AddWithValue("@id", ListView1.SelectedItems(0).Tag)
                     comm.ExecuteNonQuery()
                     ListView1.Items.Remove(ListView1.SelectedItems(0))

@@ -40,9 +40,8 @@ Public Class frmlog
             Try
                 Dim i As Integer = DataGridViewLogList.SelectedRows.Count
                 For j As Integer = i - 1 To 0 Step -1
-                    Dim cmd As New OleDbCommand
                     Dim str As String = "delete from managerlog where id=?"
-                    cmd = New OleDbCommand(str, connDB)
+                    Dim cmd As New OleDbCommand(str, connDB)
                     cmd.Parameters.AddWithValue("?", DataGridViewLogList.SelectedRows(j).Cells(0).Value)
                     cmd.ExecuteNonQuery()
                     DataGridViewLogList.Rows.Remove(DataGridViewLogList.SelectedRows(j))
@@ -105,9 +104,8 @@ Public Class frmlog
                 ' Walk the selection from the end, since removing a row also drops it from
                 ' SelectedRows; with j counting down, the lower indexes are still valid.
                 For j As Integer = i - 1 To 0 Step -1
-                    Dim cmd As New OleDbCommand
                     Dim str As String = "delete from managerlog where id=?"
-                    cmd = New OleDbCommand(str, connDB)
+                    Dim cmd As New OleDbCommand(str, connDB)
                     ' Cells(0) is the hidden id column, so id must stay first in the select lists.
                     cmd.Parameters.AddWithValue("?", DataGridViewLogList.SelectedRows(j).Cells(0).Value)
                     ' The database row is deleted before the grid row. If one fails, the loop
