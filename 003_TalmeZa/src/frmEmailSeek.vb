@@ -77,17 +77,17 @@ Public Class frmEmailSeek
    
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         Dim i As Int16
-        Dim flag As Boolean = False
+        Dim anyTicked As Boolean = False
         For i = 0 To DataGridViewEmailList.Rows.Count - 1
             ' EditedFormattedValue also counts a tick that is still being edited, and one ticked
             ' row is enough.
             If CBool(DataGridViewEmailList.Rows(i).Cells(0).EditedFormattedValue) Then
-                flag = True
+                anyTicked = True
                 Exit For
             End If
         Next
 
-        If flag Then
+        If anyTicked Then
             frmEmailSendTxt.ShowDialog()
         Else
             MsgBox("请选定要发信的邮件", MsgBoxStyle.Information, "提示")

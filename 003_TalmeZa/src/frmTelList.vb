@@ -10,21 +10,21 @@ Public Class frmTelList
     Dim CheckBox2 As CheckBox = New CheckBox
     Private Sub frmTelList_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            Dim d As DateTimePicker = New DateTimePicker
-            d.Format = DateTimePickerFormat.Long
-            d.Width = 110
-            d.Value = #10/01/2008#
+            Dim startPicker As DateTimePicker = New DateTimePicker
+            startPicker.Format = DateTimePickerFormat.Long
+            startPicker.Width = 110
+            startPicker.Value = #10/01/2008#
             ' Each insertion index counts the items already inserted. After all four inserts the
             ' strip reads: label, start picker, label, end picker, label, CheckBox1, label,
             ' CheckBox2, buttons. The query reads the pickers as Items(1) and Items(3), so this
             ' order must stay.
-            ToolStrip1.Items.Insert(1, New ToolStripControlHost(d))
+            ToolStrip1.Items.Insert(1, New ToolStripControlHost(startPicker))
 
-            Dim d2 As DateTimePicker = New DateTimePicker
-            d2.Format = DateTimePickerFormat.Long
-            d2.Width = 110
-            d2.Value = Now.Date
-            ToolStrip1.Items.Insert(3, New ToolStripControlHost(d2))
+            Dim endPicker As DateTimePicker = New DateTimePicker
+            endPicker.Format = DateTimePickerFormat.Long
+            endPicker.Width = 110
+            endPicker.Value = Now.Date
+            ToolStrip1.Items.Insert(3, New ToolStripControlHost(endPicker))
 
             CheckBox1.Checked = True
             CheckBox2.Checked = True
@@ -99,26 +99,26 @@ Public Class frmTelList
 
 
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
-        Dim strl As String = ""
+        Dim ctypeFilter As String = ""
 
-        ' With neither box checked, strl stays empty, so both directions are listed, the same as
-        ' with both checked.
+        ' With neither box checked, ctypeFilter stays empty, so both directions are listed, the
+        ' same as with both checked.
         If CheckBox1.Checked And CheckBox2.Checked Then
-            strl = ""
+            ctypeFilter = ""
         ElseIf CheckBox1.Checked Then
-            strl = " and ctype=0 "
+            ctypeFilter = " and ctype=0 "
         ElseIf CheckBox2.Checked Then
-            strl = " and ctype=1 "
+            ctypeFilter = " and ctype=1 "
         End If
 
         Dim sql As String
         If gCzy = "Admin" Then
             ' The upper bound is the day after the end date. An end of 2008/10/05 therefore takes
             ' calls up to 2008/10/06 00:00, which covers the whole last day.
-            sql = "select id,telcode,sdate,edate,ctype,remark from tellog where sdate between #" & Convert.ToDateTime(ToolStrip1.Items(1).Text) & "# and #" & DateAdd(DateInterval.Day, 1, Convert.ToDateTime(ToolStrip1.Items(3).Text)) & "# " & strl & " order by sdate desc"
+            sql = "select id,telcode,sdate,edate,ctype,remark from tellog where sdate between #" & Convert.ToDateTime(ToolStrip1.Items(1).Text) & "# and #" & DateAdd(DateInterval.Day, 1, Convert.ToDateTime(ToolStrip1.Items(3).Text)) & "# " & ctypeFilter & " order by sdate desc"
             DataGridViewTelListBinding(sql)
         Else
-            sql = "select id,telcode,sdate,edate,ctype,remark from tellog  where userid=?and sdate between #" & Convert.ToDateTime(ToolStrip1.Items(1).Text) & "# and #" & DateAdd(DateInterval.Day, 1, Convert.ToDateTime(ToolStrip1.Items(3).Text)) & "# " & strl & " order by sdate desc"
+            sql = "select id,telcode,sdate,edate,ctype,remark from tellog  where userid=?and sdate between #" & Convert.ToDateTime(ToolStrip1.Items(1).Text) & "# and #" & DateAdd(DateInterval.Day, 1, Convert.ToDateTime(ToolStrip1.Items(3).Text)) & "# " & ctypeFilter & " order by sdate desc"
             DataGridViewTelListBinding(sql, gCzy)
         End If
     End Sub
