@@ -42,8 +42,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        Dim hascus As Boolean = False
-        Dim hasbought As Boolean = False
+        Dim hasTodayVisits As Boolean = False
+        Dim hasNearVisits As Boolean = False
         Dim hasbirthday As Boolean = False
 
         ToolStripStatusLabel5.Text = "操作:[" & gCzy & "] " & uname
@@ -122,7 +122,7 @@ Partial Public Class frmMain
             oDa.Fill(ds, "Today")
            
             If ds.Tables("Today").Rows.Count > 0 Then
-                hascus = True
+                hasTodayVisits = True
             End If
             With DataGridViewToday
                 .DataSource = ds.Tables("Today")
@@ -154,7 +154,7 @@ Partial Public Class frmMain
             oDa.SelectCommand = oCmd
             oDa.Fill(ds, "Near")
             If ds.Tables("Near").Rows.Count > 0 Then
-                hasbought = True
+                hasNearVisits = True
             End If
             With DataGridViewNear
                 .DataSource = ds.Tables("Near")
@@ -207,13 +207,13 @@ Partial Public Class frmMain
         oDr1.Close()
 
         ' set current title cluster
-        If hascus Then
+        If hasTodayVisits Then
             ' Priority is today's visits, then birthdays, then upcoming visits. ButtonItem1 is
             ' used only when all three are empty or their queries failed.
             ButtonItem2.Checked = True
         ElseIf hasbirthday Then
             ButtonItem4.Checked = True
-        ElseIf hasbought Then
+        ElseIf hasNearVisits Then
             ButtonItem3.Checked = True
         Else
             ButtonItem1.Checked = True
@@ -236,13 +236,13 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub LinkLabelBirthday_OnClick(ByVal sender As Object, ByVal e As EventArgs)
         ' Name holds the customer id set when the birthday links were built.
-        Dim claw As String = DirectCast(sender, LinkLabel).Name
+        Dim cusID As String = DirectCast(sender, LinkLabel).Name
         With frmCus
             .WindowState = FormWindowState.Maximized
             .MdiParent = Me
             .Show()
             .Activate()
-            .seekCusbyID(claw)
+            .seekCusbyID(cusID)
         End With
     End Sub
     
@@ -343,9 +343,8 @@ Partial Public Class frmMain
                                   " mobile  like ?"
             Dim oDa As New OleDbDataAdapter
             Dim ds As New DataSet
-            Dim oCmd As New OleDbCommand
+            Dim oCmd As New OleDbCommand(strsql, connDB)
 
-            oCmd = New OleDbCommand(strsql, connDB)
             ' The number is wrapped in % on both sides, so any phone or mobile containing it
             ' matches. For example, 8888 matches 02088881234. An empty (withheld) caller number
             ' is passed as Null, which matches no customer.
@@ -353,10 +352,9 @@ Partial Public Class frmMain
             oCmd.Parameters.AddWithValue("?", IIf(tel = "", DBNull.Value, "%" & lblTelephone.Text & "%"))
             oDa.SelectCommand = oCmd
             oDa.Fill(ds, "cus")
-            Dim custcount As Short = 0
-            custcount = ds.Tables("cus").Rows.Count
-            ' The count is capped at 4 only to choose a layout. rd still receives every matching
-            ' row.
+            Dim custcount As Short = ds.Tables("cus").Rows.Count
+            ' The count is capped at 4 only to choose a layout. ListCustomers still receives every
+            ' matching row.
             If custcount > 4 Then
                 custcount = 4
             End If
@@ -364,19 +362,19 @@ Partial Public Class frmMain
             Select Case custcount
                 ' Zero and one match share ListView1, so an unknown caller still gets the pop-up.
                 Case 0, 1
-                    frmScroll.rd(ds.Tables("cus"), tel, frmScroll.ListView1, frmScroll.ImageList1)
+                    frmScroll.ListCustomers(ds.Tables("cus"), tel, frmScroll.ListView1, frmScroll.ImageList1)
                     frmScroll.ListView1.Visible = True
 
                 Case 2
-                    frmScroll.rd(ds.Tables("cus"), tel, frmScroll.ListView2, frmScroll.ImageList2)
+                    frmScroll.ListCustomers(ds.Tables("cus"), tel, frmScroll.ListView2, frmScroll.ImageList2)
                     frmScroll.ListView2.Visible = True
 
                 Case 3
-                    frmScroll.rd(ds.Tables("cus"), tel, frmScroll.ListView3, frmScroll.ImageList3)
+                    frmScroll.ListCustomers(ds.Tables("cus"), tel, frmScroll.ListView3, frmScroll.ImageList3)
                     frmScroll.ListView3.Visible = True
 
                 Case Else
-                    frmScroll.rd(ds.Tables("cus"), tel, frmScroll.ListView4, frmScroll.ImageList4)
+                    frmScroll.ListCustomers(ds.Tables("cus"), tel, frmScroll.ListView4, frmScroll.ImageList4)
                     frmScroll.ListView4.Visible = True
             End Select
 
@@ -455,8 +453,7 @@ Partial Public Class frmMain
                     ' Takes the tellog id part of the Tag built in frmMain_Load.
                     strsql = "delete from tellog where id=" & lsvAllTel.SelectedItems(0).Tag.ToString.Split("+")(0)
 
-                    Dim oCmd As New OleDbCommand()
-                    oCmd = New OleDbCommand(strsql, connDB)
+                    Dim oCmd As New OleDbCommand(strsql, connDB)
                     oCmd.ExecuteNonQuery()
                     ' The row is removed from the list only after the delete succeeds. On an
                     ' exception it stays.
