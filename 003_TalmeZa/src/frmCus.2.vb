@@ -52,33 +52,33 @@ Partial Public Class frmCus
         End Try
     End Sub
     '绑定客户信息
-    Private Sub bdtxt(ByVal l As Short)
+    Private Sub bdtxt(ByVal rowIndex As Short)
         ' Reads columns by position, so the order here must match the column list of the SELECT in
         ' frmCus_Load. Adding or reordering columns there shifts every field below.
-        txtCusID.Text = dsCus.Tables(0).Rows(l).Item(0).ToString
-        txtCusName.Text = dsCus.Tables(0).Rows(l).Item(1).ToString
-        comCusClevel.Text = dsCus.Tables(0).Rows(l).Item(2).ToString
-        cmbCusSex.Text = dsCus.Tables(0).Rows(l).Item(3).ToString
-        dtpCusBirthday.Value = New Date(Year(dsCus.Tables(0).Rows(l).Item(4)), Month(dsCus.Tables(0).Rows(l).Item(4)), DateAndTime.Day(dsCus.Tables(0).Rows(l).Item(4)))
-        txtzhengjian.Text = dsCus.Tables(0).Rows(l).Item(5).ToString
-        cmbCusZJ.Text = dsCus.Tables(0).Rows(l).Item(6).ToString
+        txtCusID.Text = dsCus.Tables(0).Rows(rowIndex).Item(0).ToString
+        txtCusName.Text = dsCus.Tables(0).Rows(rowIndex).Item(1).ToString
+        comCusClevel.Text = dsCus.Tables(0).Rows(rowIndex).Item(2).ToString
+        cmbCusSex.Text = dsCus.Tables(0).Rows(rowIndex).Item(3).ToString
+        dtpCusBirthday.Value = New Date(Year(dsCus.Tables(0).Rows(rowIndex).Item(4)), Month(dsCus.Tables(0).Rows(rowIndex).Item(4)), DateAndTime.Day(dsCus.Tables(0).Rows(rowIndex).Item(4)))
+        txtzhengjian.Text = dsCus.Tables(0).Rows(rowIndex).Item(5).ToString
+        cmbCusZJ.Text = dsCus.Tables(0).Rows(rowIndex).Item(6).ToString
         ' isbirthday is read as a Boolean. The two radio buttons always hold opposite values.
-        RadioButton1.Checked = dsCus.Tables(0).Rows(l).Item(7)
-        RadioButton2.Checked = Not dsCus.Tables(0).Rows(l).Item(7)
-        txtCusPhone.Text = dsCus.Tables(0).Rows(l).Item(8).ToString
-        txtCusFax.Text = dsCus.Tables(0).Rows(l).Item(9).ToString
-        txtCusMobile.Text = dsCus.Tables(0).Rows(l).Item(10).ToString
-        txtCusEmail.Text = dsCus.Tables(0).Rows(l).Item(11).ToString
-        txtCusQQ.Text = dsCus.Tables(0).Rows(l).Item(12).ToString
-        txtCusMsn.Text = dsCus.Tables(0).Rows(l).Item(13).ToString
-        txtCusCom.Text = dsCus.Tables(0).Rows(l).Item(14).ToString
-        txtCusHeadship.Text = dsCus.Tables(0).Rows(l).Item(15).ToString
-        txtCusAddress.Text = dsCus.Tables(0).Rows(l).Item(16).ToString
-        txtCusCity.Text = dsCus.Tables(0).Rows(l).Item(17).ToString
-        txtCusWeb.Text = dsCus.Tables(0).Rows(l).Item(18).ToString
-        txtCusPost.Text = dsCus.Tables(0).Rows(l).Item(19).ToString
-        rtxtCusLove.Text = dsCus.Tables(0).Rows(l).Item(20).ToString
-        rtxtCusRemark.Text = dsCus.Tables(0).Rows(l).Item(21).ToString
+        RadioButton1.Checked = dsCus.Tables(0).Rows(rowIndex).Item(7)
+        RadioButton2.Checked = Not dsCus.Tables(0).Rows(rowIndex).Item(7)
+        txtCusPhone.Text = dsCus.Tables(0).Rows(rowIndex).Item(8).ToString
+        txtCusFax.Text = dsCus.Tables(0).Rows(rowIndex).Item(9).ToString
+        txtCusMobile.Text = dsCus.Tables(0).Rows(rowIndex).Item(10).ToString
+        txtCusEmail.Text = dsCus.Tables(0).Rows(rowIndex).Item(11).ToString
+        txtCusQQ.Text = dsCus.Tables(0).Rows(rowIndex).Item(12).ToString
+        txtCusMsn.Text = dsCus.Tables(0).Rows(rowIndex).Item(13).ToString
+        txtCusCom.Text = dsCus.Tables(0).Rows(rowIndex).Item(14).ToString
+        txtCusHeadship.Text = dsCus.Tables(0).Rows(rowIndex).Item(15).ToString
+        txtCusAddress.Text = dsCus.Tables(0).Rows(rowIndex).Item(16).ToString
+        txtCusCity.Text = dsCus.Tables(0).Rows(rowIndex).Item(17).ToString
+        txtCusWeb.Text = dsCus.Tables(0).Rows(rowIndex).Item(18).ToString
+        txtCusPost.Text = dsCus.Tables(0).Rows(rowIndex).Item(19).ToString
+        rtxtCusLove.Text = dsCus.Tables(0).Rows(rowIndex).Item(20).ToString
+        rtxtCusRemark.Text = dsCus.Tables(0).Rows(rowIndex).Item(21).ToString
         ' Clearing the call-log id means that moving to an existing customer drops any pending
         ' link between a call and a new customer.
         txtTellogID.Text = ""
@@ -141,13 +141,13 @@ Partial Public Class frmCus
     '通过电话号码查询用户号码
     Public Sub seekCusbyTel(ByVal strTel As String)
         Try
-            Dim CusFlows() As DataRow
+            Dim matchRows() As DataRow
             ' A caller's number can match either the phone or the mobile column.
-            CusFlows = dsCus.Tables("customer").Select("phone='" + strTel + "' or mobile='" + strTel + "'")
+            matchRows = dsCus.Tables("customer").Select("phone='" + strTel + "' or mobile='" + strTel + "'")
             ' Only an exact single match is shown. Zero or several matches clear the form and
             ' prefill the phone, ready for entering a new customer.
-            If CusFlows.Length = 1 Then
-                i = dsCus.Tables(0).Rows.IndexOf(CusFlows(0))
+            If matchRows.Length = 1 Then
+                i = dsCus.Tables(0).Rows.IndexOf(matchRows(0))
                 bdtxt(i)
             Else
                 Call initxt()
@@ -160,12 +160,12 @@ Partial Public Class frmCus
     '通过ID查找客户
     Public Sub seekCusbyID(ByVal id As String)
         Try
-            Dim CusFlows() As DataRow
-            CusFlows = dsCus.Tables("customer").Select("id='" + id + "'")
+            Dim matchRows() As DataRow
+            matchRows = dsCus.Tables("customer").Select("id='" + id + "'")
             ' If several rows share the id, the first one is shown. With no match, the current
             ' record stays on screen.
-            If CusFlows.Length > 0 Then
-                i = dsCus.Tables(0).Rows.IndexOf(CusFlows(0))
+            If matchRows.Length > 0 Then
+                i = dsCus.Tables(0).Rows.IndexOf(matchRows(0))
                 bdtxt(i)
             End If
         Catch ex As Exception
@@ -232,19 +232,19 @@ Partial Public Class frmCus
             Dim strDay As String
             Dim strMonth As String
             '生成编码
-            Dim tmpStr As New OleDb.OleDbCommand
-            tmpStr.Connection = connDB
+            Dim maxCmd As New OleDb.OleDbCommand
+            maxCmd.Connection = connDB
             ' The sequence number is taken from what follows the date part of the existing ids,
             ' compared as a number, so it goes on past 99999.
-            tmpStr.CommandText = "select max(val(mid(id,8))) from customer"
-            Dim tmpData As Object = tmpStr.ExecuteScalar
-            Dim tmpNumber As Long
+            maxCmd.CommandText = "select max(val(mid(id,8))) from customer"
+            Dim maxSeq As Object = maxCmd.ExecuteScalar
+            Dim seqNumber As Long
             ' MAX over an empty table returns DBNull, so the first customer gets sequence 10001.
             ' Otherwise, a maximum of "10007" gives 10008.
-            If tmpData Is DBNull.Value Then
-                tmpNumber = 10001
+            If maxSeq Is DBNull.Value Then
+                seqNumber = 10001
             Else
-                tmpNumber = CInt(tmpData.ToString) + 1
+                seqNumber = CInt(maxSeq.ToString) + 1
             End If
             Dim nowDate As Date = Date.Now
             ' Pads the month and day to two digits, e.g. month 3 becomes "03", so the date part of
@@ -261,7 +261,7 @@ Partial Public Class frmCus
             End If
             ' Builds the id as "C", then the last two digits of the year, then month, day and
             ' sequence. With a five-digit sequence this is a 12-character id, then 13.
-            Dim strCode As String = "C" & nowDate.Year.ToString.Substring(2, 2) & strMonth & strDay & tmpNumber
+            Dim strCode As String = "C" & nowDate.Year.ToString.Substring(2, 2) & strMonth & strDay & seqNumber
             Try
                 ' Setting the id raises txtCusID_TextChanged, which reloads all the detail grids
                 ' for this id before the row exists.
@@ -306,15 +306,15 @@ Partial Public Class frmCus
                 If (txtTellogID.Text <> "") Then
                     Try
                         Dim strSqlLog As String = "update tellog set cusid=? where  id=?"
-                        Dim sqlcommand As New OleDbCommand
-                        sqlcommand = New OleDbCommand(strSqlLog, connDB)
+                        Dim logCmd As New OleDbCommand
+                        logCmd = New OleDbCommand(strSqlLog, connDB)
                         ' OleDb parameters are positional, so they must be added in the order of
                         ' the question marks: customer id first, then log id.
-                        sqlcommand.Parameters.AddWithValue("?", txtCusID.Text)
+                        logCmd.Parameters.AddWithValue("?", txtCusID.Text)
                         ' CInt raises an error for non-numeric text. The customer has already been
                         ' saved by then, and that insert stays in place.
-                        sqlcommand.Parameters.AddWithValue("?", CInt(txtTellogID.Text))
-                        sqlcommand.ExecuteNonQuery()
+                        logCmd.Parameters.AddWithValue("?", CInt(txtTellogID.Text))
+                        logCmd.ExecuteNonQuery()
                     Catch ex As Exception
                         MsgBox(ex.ToString)
                     End Try
@@ -335,29 +335,29 @@ Partial Public Class frmCus
     Private Sub btnCusCancle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCusCancle.Click
         ' With no id there is no stored record, so nothing is deleted.
         If txtCusID.Text <> "" Then
-            Dim tmpStr As New OleDb.OleDbCommand
-            tmpStr.Connection = connDB
+            Dim cmd As New OleDb.OleDbCommand
+            cmd.Connection = connDB
             ' ExecuteScalar returns Nothing when no row matches, so any non-Nothing result means a
             ' dependent record exists and the delete is refused.
-            tmpStr.CommandText = "select id from linkman where cusid=?"
-            tmpStr.Parameters.AddWithValue("?", txtCusID.Text)
-            Dim tmpData As New Object
-            tmpData = tmpStr.ExecuteScalar
-            If Not IsNothing(tmpData) Then
+            cmd.CommandText = "select id from linkman where cusid=?"
+            cmd.Parameters.AddWithValue("?", txtCusID.Text)
+            Dim linkmanID As New Object
+            linkmanID = cmd.ExecuteScalar
+            If Not IsNothing(linkmanID) Then
                 MsgBox("该客户有联系人信息,不能删除!", MsgBoxStyle.Critical, "警告")
                 Exit Sub
             End If
             ' The same command object is reused for each check. Its single parameter stays
             ' attached, so each query must keep exactly one placeholder for the customer id.
-            tmpStr.CommandText = "select orderID from orders where cusid=?"
-            Dim tmpData2 As Object = tmpStr.ExecuteScalar
-            If Not IsNothing(tmpData2) Then
+            cmd.CommandText = "select orderID from orders where cusid=?"
+            Dim orderID As Object = cmd.ExecuteScalar
+            If Not IsNothing(orderID) Then
                 MsgBox("该客户有销售记录,不能删除!", MsgBoxStyle.Critical, "警告")
                 Exit Sub
             End If
-            tmpStr.CommandText = "select id from visit where cusid=?"
-            Dim tmpData3 As Object = tmpStr.ExecuteScalar
-            If Not IsNothing(tmpData3) Then
+            cmd.CommandText = "select id from visit where cusid=?"
+            Dim visitID As Object = cmd.ExecuteScalar
+            If Not IsNothing(visitID) Then
                 MsgBox("该客户有拜访记录,不能删除!", MsgBoxStyle.Critical, "警告")
                 Exit Sub
             End If
