@@ -17,34 +17,34 @@ Partial Public Class frmCus
         Try
             Dim columndate As New DataGridViewTextBoxColumn
             Dim columnid As New DataGridViewTextBoxColumn
-            Dim columnidRemark As New DataGridViewTextBoxColumn
+            Dim columnRemark As New DataGridViewTextBoxColumn
             Dim columntelcode As New DataGridViewTextBoxColumn
             Dim columnType As New DataGridViewTextBoxColumn
             Dim columntelname As New DataGridViewTextBoxColumn
 
-            Dim strSqlLxr As String = ""
+            Dim strSqlTH As String = ""
             If gCzy = "Admin" Then
-                strSqlLxr = "select id,iif(ctype=0,'来电',iif(ctype=1,'去电')) as type ,telcode,sdate,edate,remark from tellog where  cusid =  ?  order by sdate desc"
+                strSqlTH = "select id,iif(ctype=0,'来电',iif(ctype=1,'去电')) as type ,telcode,sdate,edate,remark from tellog where  cusid =  ?  order by sdate desc"
 
             Else
                 ' OleDb binds ? markers by position, not by name, so userid must be added before
                 ' cusid.
-                strSqlLxr = "select id,iif(ctype=0,'来电',iif(ctype=1,'去电')) as type ,telcode,sdate,edate,remark from tellog  where userid=? and  cusid =  ? order by sdate desc"
+                strSqlTH = "select id,iif(ctype=0,'来电',iif(ctype=1,'去电')) as type ,telcode,sdate,edate,remark from tellog  where userid=? and  cusid =  ? order by sdate desc"
 
             End If
 
 
-            Dim objCmdLxr As New OleDbCommand(strSqlLxr, connDB)
+            Dim objCmdTH As New OleDbCommand(strSqlTH, connDB)
             If gCzy <> "Admin" Then
-                objCmdLxr.Parameters.AddWithValue("@userid", If(gCzy, ""))
+                objCmdTH.Parameters.AddWithValue("@userid", If(gCzy, ""))
             End If
-            objCmdLxr.Parameters.AddWithValue("@cusid", Me.txtCusID.Text)
+            objCmdTH.Parameters.AddWithValue("@cusid", Me.txtCusID.Text)
 
             ' Reset drops the old tables and schema so Fill builds "telphone" again from the
             ' current query. dsTH and daTH must already exist, or the Catch shows the binding
             ' error.
             Me.dsTH.Reset()
-            Me.daTH.SelectCommand = objCmdLxr
+            Me.daTH.SelectCommand = objCmdTH
             Me.daTH.Fill(dsTH, "telphone")
             ' Set before the data source, or the grid makes its own columns besides those below.
             Me.DataGridViewTH.AutoGenerateColumns = False
@@ -89,12 +89,12 @@ Partial Public Class frmCus
             Me.DataGridViewTH.Columns.Add(columnedate)
 
 
-            columnidRemark.DataPropertyName = "remark"
-            columnidRemark.HeaderText = "备注(点击编辑)"
-            columnidRemark.Name = "remark"
+            columnRemark.DataPropertyName = "remark"
+            columnRemark.HeaderText = "备注(点击编辑)"
+            columnRemark.Name = "remark"
             ' Remark is the only editable column; the overlay editor is opened on it in CellEnter.
-            columnidRemark.ReadOnly = False
-            Me.DataGridViewTH.Columns.Add(columnidRemark)
+            columnRemark.ReadOnly = False
+            Me.DataGridViewTH.Columns.Add(columnRemark)
 
         Catch
             MsgBox("绑定通话记录出错")
@@ -314,17 +314,17 @@ Partial Public Class frmCus
                 Dim aRow As DataRow = CType(Me.DataGridViewOrder.CurrentRow.DataBoundItem, DataRowView).Row
 
                 '删除订单,删除详细信息
-                Dim linkStr As String = "delete * from orderdetail where orderID=?"
+                Dim detailStr As String = "delete * from orderdetail where orderID=?"
                 ' Line items are removed by a direct command once the order is gone, so an order
                 ' the database refuses to delete keeps its lines.
-                Dim objCmdLXR As New OleDbCommand(linkStr, connDB)
+                Dim objCmdDetail As New OleDbCommand(detailStr, connDB)
                 ' The id is read before aRow.Delete, because a DataRow marked deleted no longer
                 ' gives access to its current field values.
-                objCmdLXR.Parameters.AddWithValue("@orderID", aRow(0))
+                objCmdDetail.Parameters.AddWithValue("@orderID", aRow(0))
 
                 aRow.Delete()
                 daOrder.Update(dsOrder, "orders")
-                objCmdLXR.ExecuteNonQuery()
+                objCmdDetail.ExecuteNonQuery()
 
             Catch ex As Exception
                 dsOrder.Tables("orders").RejectChanges()
@@ -369,53 +369,53 @@ Partial Public Class frmCus
 
             Me.DataGridViewOrderList.AutoGenerateColumns = False
 
-            Dim cty As New OleDbCommand
-            cty.Connection = connDB
-            cty.CommandText = "SELECT Sum(amount*price*discount/10) AS summer from orderdetail where orderid=?"
-            cty.Parameters.AddWithValue("@orderid", Me.DataGridViewOrder.CurrentRow.Cells(0).Value)
-            Dim sumer = cty.ExecuteScalar()
+            Dim sumCmd As New OleDbCommand
+            sumCmd.Connection = connDB
+            sumCmd.CommandText = "SELECT Sum(amount*price*discount/10) AS summer from orderdetail where orderid=?"
+            sumCmd.Parameters.AddWithValue("@orderid", Me.DataGridViewOrder.CurrentRow.Cells(0).Value)
+            Dim orderTotal = sumCmd.ExecuteScalar()
 
 
             Me.DataGridViewOrderList.DataSource = dsOrderList.Tables("orderdetaillist")
 
-            Dim columnOrderNbr As New DataGridViewTextBoxColumn
-            columnOrderNbr.DataPropertyName = "serial"
-            columnOrderNbr.HeaderText = "产品编号"
-            columnOrderNbr.Name = "serial"
-            columnOrderNbr.ReadOnly = True
-            Me.DataGridViewOrderList.Columns.Add(columnOrderNbr)
+            Dim columnSerial As New DataGridViewTextBoxColumn
+            columnSerial.DataPropertyName = "serial"
+            columnSerial.HeaderText = "产品编号"
+            columnSerial.Name = "serial"
+            columnSerial.ReadOnly = True
+            Me.DataGridViewOrderList.Columns.Add(columnSerial)
 
 
-            Dim columnOrderDate As New DataGridViewTextBoxColumn
-            columnOrderDate.DataPropertyName = "name"
-            columnOrderDate.HeaderText = "产品名称"
-            columnOrderDate.Name = "name"
-            columnOrderDate.ReadOnly = True
-            Me.DataGridViewOrderList.Columns.Add(columnOrderDate)
+            Dim columnName As New DataGridViewTextBoxColumn
+            columnName.DataPropertyName = "name"
+            columnName.HeaderText = "产品名称"
+            columnName.Name = "name"
+            columnName.ReadOnly = True
+            Me.DataGridViewOrderList.Columns.Add(columnName)
 
 
-            Dim columnOrderTime As New DataGridViewTextBoxColumn
-            columnOrderTime.DataPropertyName = "unit"
-            columnOrderTime.HeaderText = "单位"
-            columnOrderTime.Name = "unit"
-            columnOrderTime.ReadOnly = True
-            Me.DataGridViewOrderList.Columns.Add(columnOrderTime)
+            Dim columnUnit As New DataGridViewTextBoxColumn
+            columnUnit.DataPropertyName = "unit"
+            columnUnit.HeaderText = "单位"
+            columnUnit.Name = "unit"
+            columnUnit.ReadOnly = True
+            Me.DataGridViewOrderList.Columns.Add(columnUnit)
 
-            Dim columnCus As New DataGridViewTextBoxColumn
-            columnCus.DataPropertyName = "amount"
-            columnCus.HeaderText = "数量"
-            columnCus.Name = "unit"
-            columnCus.ReadOnly = True
-            Me.DataGridViewOrderList.Columns.Add(columnCus)
+            Dim columnAmount As New DataGridViewTextBoxColumn
+            columnAmount.DataPropertyName = "amount"
+            columnAmount.HeaderText = "数量"
+            columnAmount.Name = "unit"
+            columnAmount.ReadOnly = True
+            Me.DataGridViewOrderList.Columns.Add(columnAmount)
 
-            Dim columnAse As New DataGridViewTextBoxColumn
-            columnAse.DataPropertyName = "age"
-            columnAse.HeaderText = "金额(元)"
-            columnAse.Name = "age"
-            columnAse.ReadOnly = True
+            Dim columnMoney As New DataGridViewTextBoxColumn
+            columnMoney.DataPropertyName = "age"
+            columnMoney.HeaderText = "金额(元)"
+            columnMoney.Name = "age"
+            columnMoney.ReadOnly = True
             ' "c" formats the amount as currency in the current culture.
-            columnAse.DefaultCellStyle.Format = "c"
-            Me.DataGridViewOrderList.Columns.Add(columnAse)
+            columnMoney.DefaultCellStyle.Format = "c"
+            Me.DataGridViewOrderList.Columns.Add(columnMoney)
 
             Me.DataGridViewOrderList.Visible = True
             Me.DataGridViewOrderList.ReadOnly = False
@@ -500,15 +500,15 @@ Partial Public Class frmCus
         End If
 
         Try
-            Dim tempTelcode As String = Trim(Me.txtCusPhone.Text)
+            Dim telCode As String = Trim(Me.txtCusPhone.Text)
             ' Without a customer id the call is logged under "N". The log is written before
             ' dialing, so the attempt is recorded even if dialing then throws.
             If Me.txtCusID.Text = "" Then
-                Dim tellogid As String = frmMain.insertDbTellog(tempTelcode, "N", 1)
-                frmMain.insertItemtel(tempTelcode, tellogid, "N", 1)
+                Dim tellogid As String = frmMain.insertDbTellog(telCode, "N", 1)
+                frmMain.insertItemtel(telCode, tellogid, "N", 1)
             Else
-                Dim tellogid As String = frmMain.insertDbTellog(tempTelcode, Me.txtCusID.Text, 1)
-                frmMain.insertItemtel(tempTelcode, tellogid, Me.txtCusID.Text, 1)
+                Dim tellogid As String = frmMain.insertDbTellog(telCode, Me.txtCusID.Text, 1)
+                frmMain.insertItemtel(telCode, tellogid, Me.txtCusID.Text, 1)
             End If
 
             ' Hands-free is switched off and then on again before dialing, so the device starts
@@ -517,7 +517,7 @@ Partial Public Class frmCus
             frmMain.AxUsbPhoneBoxCtrl1.HandFreeOn(lnSelDevice)
 
             ' The length passed is that of the trimmed number.
-            frmMain.AxUsbPhoneBoxCtrl1.DialNumber(lnSelDevice, tempTelcode, tempTelcode.Length)
+            frmMain.AxUsbPhoneBoxCtrl1.DialNumber(lnSelDevice, telCode, telCode.Length)
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
@@ -549,21 +549,21 @@ Partial Public Class frmCus
         End If
 
         Try
-            Dim tempTelcode As String = Trim(Me.txtCusMobile.Text)
+            Dim telCode As String = Trim(Me.txtCusMobile.Text)
             ' Without a customer id the call is logged under "N"; the log is written before the
             ' number is dialed.
             If Me.txtCusID.Text = "" Then
-                Dim tellogid As String = frmMain.insertDbTellog(tempTelcode, "N", 1)
-                frmMain.insertItemtel(tempTelcode, tellogid, "N", 1)
+                Dim tellogid As String = frmMain.insertDbTellog(telCode, "N", 1)
+                frmMain.insertItemtel(telCode, tellogid, "N", 1)
             Else
-                Dim tellogid As String = frmMain.insertDbTellog(tempTelcode, Me.txtCusID.Text, 1)
-                frmMain.insertItemtel(tempTelcode, tellogid, Me.txtCusID.Text, 1)
+                Dim tellogid As String = frmMain.insertDbTellog(telCode, Me.txtCusID.Text, 1)
+                frmMain.insertItemtel(telCode, tellogid, Me.txtCusID.Text, 1)
             End If
 
             frmMain.AxUsbPhoneBoxCtrl1.HandFreeOff(lnSelDevice)
             frmMain.AxUsbPhoneBoxCtrl1.HandFreeOn(lnSelDevice)
 
-            frmMain.AxUsbPhoneBoxCtrl1.DialNumber(lnSelDevice, tempTelcode, tempTelcode.Length)
+            frmMain.AxUsbPhoneBoxCtrl1.DialNumber(lnSelDevice, telCode, telCode.Length)
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
