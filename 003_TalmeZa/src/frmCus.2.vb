@@ -269,7 +269,7 @@ Partial Public Class frmCus
                 Dim row As DataRow
                 row = dsCus.Tables("customer").NewRow()
 
-                row("id") = txtCusID.Text.ToString
+                row("id") = txtCusID.Text
                 row("name") = txtCusName.Text
                 row("clevel") = comCusClevel.Text
                 row("sex") = cmbCusSex.Text
@@ -306,8 +306,7 @@ Partial Public Class frmCus
                 If (txtTellogID.Text <> "") Then
                     Try
                         Dim strSqlLog As String = "update tellog set cusid=? where  id=?"
-                        Dim logCmd As New OleDbCommand
-                        logCmd = New OleDbCommand(strSqlLog, connDB)
+                        Dim logCmd As New OleDbCommand(strSqlLog, connDB)
                         ' OleDb parameters are positional, so they must be added in the order of
                         ' the question marks: customer id first, then log id.
                         logCmd.Parameters.AddWithValue("?", txtCusID.Text)
@@ -341,8 +340,7 @@ Partial Public Class frmCus
             ' dependent record exists and the delete is refused.
             cmd.CommandText = "select id from linkman where cusid=?"
             cmd.Parameters.AddWithValue("?", txtCusID.Text)
-            Dim linkmanID As New Object
-            linkmanID = cmd.ExecuteScalar
+            Dim linkmanID As Object = cmd.ExecuteScalar
             If Not IsNothing(linkmanID) Then
                 MsgBox("该客户有联系人信息,不能删除!", MsgBoxStyle.Critical, "警告")
                 Exit Sub

@@ -463,8 +463,7 @@ Partial Public Class frmCus
             Try
                 Dim aRow As DataRow = CType(Me.DataGridViewTH.CurrentRow.DataBoundItem, DataRowView).Row
                 Dim delstr As String = "delete from tellog where id=?"
-                Dim objCmd As New OleDbCommand
-                objCmd = New OleDbCommand(delstr, connDB)
+                Dim objCmd As New OleDbCommand(delstr, connDB)
                 ' The id is read before aRow.Delete, because a deleted DataRow no longer gives
                 ' access to its current field values.
                 objCmd.Parameters.AddWithValue("@id", aRow(0))
@@ -637,8 +636,7 @@ Partial Public Class frmCus
         Try
             ' The parameters fill the ? markers by position: remark first, then id.
             Dim updatestr As String = "update tellog " & " set remark=? where id=?"
-            Dim objCmd As New OleDbCommand
-            objCmd = New OleDbCommand(updatestr, connDB)
+            Dim objCmd As New OleDbCommand(updatestr, connDB)
             objCmd.Parameters.AddWithValue("@remark", Me.TextBoxTHRemark.Text)
             ' Cells(0) is the hidden id column, because it is the first column bataBindingTH adds.
             objCmd.Parameters.AddWithValue("@id", Me.DataGridViewTH.CurrentRow.Cells(0).Value)
