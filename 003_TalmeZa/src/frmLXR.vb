@@ -25,19 +25,19 @@ Public Class frmLXR
 
     End Sub
 
-    Private Sub bdLXR(ByVal l As Short)
+    Private Sub bdLXR(ByVal rowIndex As Short)
         Try
             ' Columns are read by position: id, name, certificate type, certificate number, phone,
             ' mobile, e-mail, remark. A bad row index fails on this line and leaves every field
             ' unchanged.
-            txtID.Text = frmCus.dsLxr.Tables(0).Rows(l).Item(0).ToString
-            txtName.Text = frmCus.dsLxr.Tables(0).Rows(l).Item(1).ToString
-            comZJ.Text = frmCus.dsLxr.Tables(0).Rows(l).Item(2).ToString
-            txtZJID.Text = frmCus.dsLxr.Tables(0).Rows(l).Item(3).ToString
-            txtTel.Text = frmCus.dsLxr.Tables(0).Rows(l).Item(4).ToString
-            txtMobile.Text = frmCus.dsLxr.Tables(0).Rows(l).Item(5).ToString
-            txtEmail.Text = frmCus.dsLxr.Tables(0).Rows(l).Item(6).ToString
-            txtRemark.Text = frmCus.dsLxr.Tables(0).Rows(l).Item(7).ToString
+            txtID.Text = frmCus.dsLxr.Tables(0).Rows(rowIndex).Item(0).ToString
+            txtName.Text = frmCus.dsLxr.Tables(0).Rows(rowIndex).Item(1).ToString
+            comZJ.Text = frmCus.dsLxr.Tables(0).Rows(rowIndex).Item(2).ToString
+            txtZJID.Text = frmCus.dsLxr.Tables(0).Rows(rowIndex).Item(3).ToString
+            txtTel.Text = frmCus.dsLxr.Tables(0).Rows(rowIndex).Item(4).ToString
+            txtMobile.Text = frmCus.dsLxr.Tables(0).Rows(rowIndex).Item(5).ToString
+            txtEmail.Text = frmCus.dsLxr.Tables(0).Rows(rowIndex).Item(6).ToString
+            txtRemark.Text = frmCus.dsLxr.Tables(0).Rows(rowIndex).Item(7).ToString
 
         Catch ex As Exception
         End Try
@@ -189,41 +189,41 @@ Public Class frmLXR
             End Try
         ElseIf Trim(frmCus.txtCusID.Text) <> "" And flag = 0 Then
             Try
-                Dim ID As Object
+                Dim maxSeq As Object
                 Dim dqID As Long
                 Dim cmdID As New OleDbCommand
                 cmdID.Connection = connDB
                 ' The counter is the number after the date part of every existing id, so it runs
                 ' across all customers and days and does not restart each day.
                 cmdID.CommandText = "select max(val(mid(id,8))) from linkman"
-                ID = cmdID.ExecuteScalar
-                If ID Is DBNull.Value Then
+                maxSeq = cmdID.ExecuteScalar
+                If maxSeq Is DBNull.Value Then
                     ' An empty linkman table gives DBNull, so numbering starts at 1001.
                     dqID = 1001
                 Else
-                    dqID = CInt(ID.ToString) + 1
+                    dqID = CInt(maxSeq.ToString) + 1
                 End If
-                Dim strday, strmonth, ISOdate As String
-                Dim tes As Date = Date.Now
+                Dim strday, strmonth, newID As String
+                Dim nowDate As Date = Date.Now
                 ' Month and day are padded to two digits so the ID keeps a fixed layout.
-                If Len(tes.Month.ToString()) = 1 Then
-                    strmonth = "0" & tes.Month
+                If Len(nowDate.Month.ToString()) = 1 Then
+                    strmonth = "0" & nowDate.Month
                 Else
-                    strmonth = tes.Month
+                    strmonth = nowDate.Month
                 End If
-                If Len(tes.Day.ToString()) = 1 Then
-                    strday = "0" & tes.Day
+                If Len(nowDate.Day.ToString()) = 1 Then
+                    strday = "0" & nowDate.Day
                 Else
-                    strday = tes.Day
+                    strday = nowDate.Day
                 End If
                 ' The ID is "L", the last two digits of the year, then the day, then the month
                 ' (day before month), then the counter. With day 7, month 11 and counter 1024, the
                 ' part after the year is 07111024.
-                ISOdate = "L" & CStr(tes.Year).Substring(2, 2) & strday & strmonth & dqID
+                newID = "L" & CStr(nowDate.Year).Substring(2, 2) & strday & strmonth & dqID
 
                 Dim rowX As DataRow
                 rowX = frmCus.dsLxr.Tables("linkman").NewRow
-                rowX.Item("id") = ISOdate
+                rowX.Item("id") = newID
                 rowX.Item("linkname") = txtName.Text
                 rowX.Item("certificate") = comZJ.Text
                 rowX.Item("codeid") = txtZJID.Text
