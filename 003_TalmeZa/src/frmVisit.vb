@@ -158,16 +158,16 @@ Public Class frmVisit
                     ' "1002" = "L2405031002".
                     idstr = "L" & CStr(.Year).Substring(2, 2) & newday & newmonth & newid
                 End With
-                Dim rows As DataRow = frmCus.dsBF.Tables("visit").NewRow
-                rows.Item("id") = idstr
-                rows.Item("mdate") = Format(Me.DateTimePicker1.Value, "yyyy-MM-dd")
-                rows.Item("mtime") = Format(Me.DateTimePicker2.Value, "HH:mm")
-                rows.Item("title") = txtTitle.Text
-                rows.Item("cmethod") = txtCmethod.Text
-                rows.Item("hr") = txtHR.Text
-                rows.Item("content") = txtContent.Text
-                rows.Item("cusid") = frmCus.txtCusID.Text
-                frmCus.dsBF.Tables("visit").Rows.Add(rows)
+                Dim row As DataRow = frmCus.dsBF.Tables("visit").NewRow
+                row.Item("id") = idstr
+                row.Item("mdate") = Format(Me.DateTimePicker1.Value, "yyyy-MM-dd")
+                row.Item("mtime") = Format(Me.DateTimePicker2.Value, "HH:mm")
+                row.Item("title") = txtTitle.Text
+                row.Item("cmethod") = txtCmethod.Text
+                row.Item("hr") = txtHR.Text
+                row.Item("content") = txtContent.Text
+                row.Item("cusid") = frmCus.txtCusID.Text
+                frmCus.dsBF.Tables("visit").Rows.Add(row)
                 '保存
                 frmCus.daBF.Update(frmCus.dsBF, "visit")
                 SaveVisitTime(idstr, DateTimePicker1.Value, DateTimePicker2.Value)
@@ -185,21 +185,21 @@ Public Class frmVisit
         Me.Close()
     End Sub
 
-    Private Sub bdBF(ByVal l As Short)
+    Private Sub bdBF(ByVal rowIndex As Short)
         Try
             ' Row indexes here count in Tables(0), which the rest of the form reaches as "visit",
             ' so both must be the same table.
-            txtid.Text = frmCus.dsBF.Tables(0).Rows(l)(0).ToString
-            Dim mdate As Date = frmCus.dsBF.Tables(0).Rows(l)(1)
-            Dim mtime As Date = frmCus.dsBF.Tables(0).Rows(l)(2)
+            txtid.Text = frmCus.dsBF.Tables(0).Rows(rowIndex)(0).ToString
+            Dim mdate As Date = frmCus.dsBF.Tables(0).Rows(rowIndex)(1)
+            Dim mtime As Date = frmCus.dsBF.Tables(0).Rows(rowIndex)(2)
             ' Both pickers get the same value, built from the stored date plus the stored hour and
             ' minute. One shows the date and the other the time.
             DateTimePicker1.Value = New DateTime(mdate.Year, mdate.Month, mdate.Day, mtime.Hour, mtime.Minute, 0)
             DateTimePicker2.Value = New DateTime(mdate.Year, mdate.Month, mdate.Day, mtime.Hour, mtime.Minute, 0)
-            txtTitle.Text = frmCus.dsBF.Tables(0).Rows(l)(3).ToString
-            txtCmethod.Text = frmCus.dsBF.Tables(0).Rows(l)(4).ToString
-            txtHR.Text = frmCus.dsBF.Tables(0).Rows(l)(5).ToString
-            txtContent.Text = frmCus.dsBF.Tables(0).Rows(l)(6).ToString
+            txtTitle.Text = frmCus.dsBF.Tables(0).Rows(rowIndex)(3).ToString
+            txtCmethod.Text = frmCus.dsBF.Tables(0).Rows(rowIndex)(4).ToString
+            txtHR.Text = frmCus.dsBF.Tables(0).Rows(rowIndex)(5).ToString
+            txtContent.Text = frmCus.dsBF.Tables(0).Rows(rowIndex)(6).ToString
         Catch exp As Exception
 
         End Try
@@ -225,9 +225,9 @@ Public Class frmVisit
         Try
             ' Doubling single quotes keeps an id that contains an apostrophe inside the filter
             ' literal.
-            Dim s As DataRow() = frmCus.dsBF.Tables("visit").Select("id='" & Replace(id, "'", "''") & "'")
-            If s.Length > 0 Then
-                i = frmCus.dsBF.Tables(0).Rows.IndexOf(s(0))
+            Dim foundRows As DataRow() = frmCus.dsBF.Tables("visit").Select("id='" & Replace(id, "'", "''") & "'")
+            If foundRows.Length > 0 Then
+                i = frmCus.dsBF.Tables(0).Rows.IndexOf(foundRows(0))
                 Call bdBF(i)
             Else
                 ' With no match the form falls back to the first position and blank fields.

@@ -141,21 +141,21 @@ Public Class frmVisitA
     ''' title bar), 5 method, 6 staff, 7 notes. Any error stops loading and leaves the remaining
     ''' fields as they were.
     ''' </summary>
-    Private Sub bdBF(ByVal l As Short)
+    Private Sub bdBF(ByVal rowIndex As Short)
 
         Try
-            txtid.Text = frmBFSeek.dsBF.Tables(0).Rows(l)(0).ToString
-            Dim [cDate] As Date = IIf(IsDBNull(frmBFSeek.dsBF.Tables(0).Rows(l)(1)), Now, frmBFSeek.dsBF.Tables(0).Rows(l)(1))
-            Dim cTime As Date = IIf(IsDBNull(frmBFSeek.dsBF.Tables(0).Rows(l)(2)), Now, frmBFSeek.dsBF.Tables(0).Rows(l)(2))
+            txtid.Text = frmBFSeek.dsBF.Tables(0).Rows(rowIndex)(0).ToString
+            Dim visitDate As Date = IIf(IsDBNull(frmBFSeek.dsBF.Tables(0).Rows(rowIndex)(1)), Now, frmBFSeek.dsBF.Tables(0).Rows(rowIndex)(1))
+            Dim visitTime As Date = IIf(IsDBNull(frmBFSeek.dsBF.Tables(0).Rows(rowIndex)(2)), Now, frmBFSeek.dsBF.Tables(0).Rows(rowIndex)(2))
             ' Both pickers get the row's date joined with its time, with seconds set to zero; an
             ' empty date or time takes the current one. One shows the date and the other shows HH:mm.
-            DateTimePicker1.Value = New Date([cDate].Year, [cDate].Month, [cDate].Day, cTime.Hour, cTime.Minute, 0)
-            DateTimePicker2.Value = New Date([cDate].Year, [cDate].Month, [cDate].Day, cTime.Hour, cTime.Minute, 0)
-            txtTitle.Text = frmBFSeek.dsBF.Tables(0).Rows(l)(3).ToString
-            Me.Text = "客户：" & frmBFSeek.dsBF.Tables(0).Rows(l)(4).ToString & "拜访、会面记录"
-            txtCmethod.Text = frmBFSeek.dsBF.Tables(0).Rows(l)(5).ToString
-            txtHR.Text = frmBFSeek.dsBF.Tables(0).Rows(l)(6).ToString
-            txtContent.Text = frmBFSeek.dsBF.Tables(0).Rows(l)(7).ToString
+            DateTimePicker1.Value = New Date(visitDate.Year, visitDate.Month, visitDate.Day, visitTime.Hour, visitTime.Minute, 0)
+            DateTimePicker2.Value = New Date(visitDate.Year, visitDate.Month, visitDate.Day, visitTime.Hour, visitTime.Minute, 0)
+            txtTitle.Text = frmBFSeek.dsBF.Tables(0).Rows(rowIndex)(3).ToString
+            Me.Text = "客户：" & frmBFSeek.dsBF.Tables(0).Rows(rowIndex)(4).ToString & "拜访、会面记录"
+            txtCmethod.Text = frmBFSeek.dsBF.Tables(0).Rows(rowIndex)(5).ToString
+            txtHR.Text = frmBFSeek.dsBF.Tables(0).Rows(rowIndex)(6).ToString
+            txtContent.Text = frmBFSeek.dsBF.Tables(0).Rows(rowIndex)(7).ToString
 
         Catch
         End Try
