@@ -24,7 +24,7 @@ Public Class frmBooking
             End Try
         ElseIf Trim(frmCus.txtCusID.Text) <> "" And flag = 0 Then
             Dim maxid As Object
-            Dim max As Long
+            Dim seqNumber As Long
             Dim ysday, ysmonth As String
             Try
 
@@ -38,10 +38,10 @@ Public Class frmBooking
 
                 ' An empty visit table gives DBNull, so numbering starts at 1001.
                 If maxid Is DBNull.Value Then
-                    max = 1001
+                    seqNumber = 1001
                 Else
                     ' Example: a largest suffix of "1234" gives 1235.
-                    max = CInt(maxid.ToString()) + 1
+                    seqNumber = CInt(maxid.ToString()) + 1
                 End If
 
                 Dim today As Date = Date.Now
@@ -63,7 +63,7 @@ Public Class frmBooking
                 '流水号变更的 1.5 版本
                 '流水号：
                 'L(1位,LOSE缩写)+年(2位)+日月(各2位)+流水号（4位）
-                Dim id As String = "L" & today.Year.ToString().Substring(2, 2) & ysday & ysmonth & max
+                Dim id As String = "L" & today.Year.ToString().Substring(2, 2) & ysday & ysmonth & seqNumber
 
                 Dim row As DataRow
                 row = frmCus.dsYY.Tables("booking").NewRow
@@ -129,20 +129,20 @@ Public Class frmBooking
 
         End Try
     End Sub
-    Private Sub bdYY(ByVal l As Short)
+    Private Sub bdYY(ByVal rowIndex As Short)
         Try
-            txtid.Text = frmCus.dsYY.Tables(0).Rows(l).Item(0).ToString
+            txtid.Text = frmCus.dsYY.Tables(0).Rows(rowIndex).Item(0).ToString
 
             ' Columns 1 and 2 hold the date and the time; both pickers get the combined value, and
             ' DateTimePicker2 shows only HH:mm.
-            Dim t As Date = frmCus.dsYY.Tables(0).Rows(l).Item(1)
-            Dim s As Date = frmCus.dsYY.Tables(0).Rows(l).Item(2)
-            DateTimePicker1.Value = New Date(t.Year, t.Month, t.Day, s.Hour, s.Minute, 0)
-            DateTimePicker2.Value = New Date(t.Year, t.Month, t.Day, s.Hour, s.Minute, 0)
+            Dim bookDate As Date = frmCus.dsYY.Tables(0).Rows(rowIndex).Item(1)
+            Dim bookTime As Date = frmCus.dsYY.Tables(0).Rows(rowIndex).Item(2)
+            DateTimePicker1.Value = New Date(bookDate.Year, bookDate.Month, bookDate.Day, bookTime.Hour, bookTime.Minute, 0)
+            DateTimePicker2.Value = New Date(bookDate.Year, bookDate.Month, bookDate.Day, bookTime.Hour, bookTime.Minute, 0)
 
-            txtTitle.Text = frmCus.dsYY.Tables(0).Rows(l).Item(3).ToString
-            txtCmethod.Text = frmCus.dsYY.Tables(0).Rows(l).Item(4).ToString
-            txtContent.Text = frmCus.dsYY.Tables(0).Rows(l).Item(5).ToString
+            txtTitle.Text = frmCus.dsYY.Tables(0).Rows(rowIndex).Item(3).ToString
+            txtCmethod.Text = frmCus.dsYY.Tables(0).Rows(rowIndex).Item(4).ToString
+            txtContent.Text = frmCus.dsYY.Tables(0).Rows(rowIndex).Item(5).ToString
         Catch ex As Exception
 
         End Try
@@ -158,11 +158,11 @@ Public Class frmBooking
 
     Private Sub seekYY(ByVal id As String)
         Try
-            Dim row As DataRow() = frmCus.dsYY.Tables("booking").Select("id='" + id + "'")
-            If row.Length > 0 Then
+            Dim foundRows As DataRow() = frmCus.dsYY.Tables("booking").Select("id='" + id + "'")
+            If foundRows.Length > 0 Then
                 ' i is the row's position in Tables(0); save and convert write back to that same
                 ' row.
-                i = frmCus.dsYY.Tables(0).Rows.IndexOf(row(0))
+                i = frmCus.dsYY.Tables(0).Rows.IndexOf(foundRows(0))
                 bdYY(i)
             Else
                 ' With no match, txtid stays empty, so neither the edit branch of save nor the

@@ -18,17 +18,17 @@ Public Class frmBookingA
 
                 ' OleDb binds ? markers by position, not by name, so the parameters must be added
                 ' in the order of the ? marks in this statement.
-                Dim cmdUp As String = "update visit set cdate=?,ctime=?,title=?,cmethod=?, content=? where id= ?"
+                Dim updateSql As String = "update visit set cdate=?,ctime=?,title=?,cmethod=?, content=? where id= ?"
 
-                Dim da As New OleDb.OleDbCommand
-                da = New OleDb.OleDbCommand(cmdUp, connDB)
-                da.Parameters.AddWithValue("cdate", Format(DateTimePicker1.Value, "yyyy-MM-dd"))
-                da.Parameters.AddWithValue("ctime", Format(DateTimePicker2.Value, "HH:mm"))
-                da.Parameters.AddWithValue("title", txtTitle.Text)
-                da.Parameters.AddWithValue("cmethod", txtCmethod.Text)
-                da.Parameters.AddWithValue("content", txtContent.Text)
-                da.Parameters.AddWithValue("id", txtid.Text)
-                da.ExecuteNonQuery()
+                Dim cmd As New OleDb.OleDbCommand
+                cmd = New OleDb.OleDbCommand(updateSql, connDB)
+                cmd.Parameters.AddWithValue("cdate", Format(DateTimePicker1.Value, "yyyy-MM-dd"))
+                cmd.Parameters.AddWithValue("ctime", Format(DateTimePicker2.Value, "HH:mm"))
+                cmd.Parameters.AddWithValue("title", txtTitle.Text)
+                cmd.Parameters.AddWithValue("cmethod", txtCmethod.Text)
+                cmd.Parameters.AddWithValue("content", txtContent.Text)
+                cmd.Parameters.AddWithValue("id", txtid.Text)
+                cmd.ExecuteNonQuery()
 
             Catch ex As Exception
                 MsgBox(ex.ToString)
@@ -47,33 +47,33 @@ Public Class frmBookingA
 
     Private Sub frmBooking_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call iniYY()
-        Dim cid As String
+        Dim bookingID As String
         Try
             ' Cells(0) holds the booking id. If there is no current cell, the error is ignored and
             ' the form stays blank from iniYY.
-            cid = frmYYSeek.DataGridView1.Rows(frmYYSeek.DataGridView1.CurrentCell.RowIndex).Cells(0).Value
-            Call seekYY(cid)
+            bookingID = frmYYSeek.DataGridView1.Rows(frmYYSeek.DataGridView1.CurrentCell.RowIndex).Cells(0).Value
+            Call seekYY(bookingID)
         Catch ex As Exception
 
         End Try
 
 
     End Sub
-    Private Sub bdYY(ByVal i As Short)
+    Private Sub bdYY(ByVal rowIndex As Short)
         '绑定预约实体数据
         Try
-            txtid.Text = frmYYSeek.dsYY.Tables(0).Rows(i).Item(0).ToString
+            txtid.Text = frmYYSeek.dsYY.Tables(0).Rows(rowIndex).Item(0).ToString
 
-            Dim d1 As Date = IIf(IsDBNull(frmYYSeek.dsYY.Tables(0).Rows(i).Item(1)), Now, frmYYSeek.dsYY.Tables(0).Rows(i).Item(1))
-            Dim d2 As Date = IIf(IsDBNull(frmYYSeek.dsYY.Tables(0).Rows(i).Item(2)), Now, frmYYSeek.dsYY.Tables(0).Rows(i).Item(2))
+            Dim bookDate As Date = IIf(IsDBNull(frmYYSeek.dsYY.Tables(0).Rows(rowIndex).Item(1)), Now, frmYYSeek.dsYY.Tables(0).Rows(rowIndex).Item(1))
+            Dim bookTime As Date = IIf(IsDBNull(frmYYSeek.dsYY.Tables(0).Rows(rowIndex).Item(2)), Now, frmYYSeek.dsYY.Tables(0).Rows(rowIndex).Item(2))
             ' Both pickers get one combined value: the date from column 1 and the hour and minute
             ' from column 2, with seconds zeroed; an empty date or time takes the current one.
-            DateTimePicker1.Value = New Date(d1.Year, d1.Month, d1.Day, d2.Hour, d2.Minute, 0)
-            DateTimePicker2.Value = New Date(d1.Year, d1.Month, d1.Day, d2.Hour, d2.Minute, 0)
-            txtTitle.Text = frmYYSeek.dsYY.Tables(0).Rows(i).Item(3).ToString
-            Me.Text = "客户：" & frmYYSeek.dsYY.Tables(0).Rows(i).Item(4).ToString & "预约"
-            txtCmethod.Text = frmYYSeek.dsYY.Tables(0).Rows(i).Item(5).ToString
-            txtContent.Text = frmYYSeek.dsYY.Tables(0).Rows(i).Item(6).ToString
+            DateTimePicker1.Value = New Date(bookDate.Year, bookDate.Month, bookDate.Day, bookTime.Hour, bookTime.Minute, 0)
+            DateTimePicker2.Value = New Date(bookDate.Year, bookDate.Month, bookDate.Day, bookTime.Hour, bookTime.Minute, 0)
+            txtTitle.Text = frmYYSeek.dsYY.Tables(0).Rows(rowIndex).Item(3).ToString
+            Me.Text = "客户：" & frmYYSeek.dsYY.Tables(0).Rows(rowIndex).Item(4).ToString & "预约"
+            txtCmethod.Text = frmYYSeek.dsYY.Tables(0).Rows(rowIndex).Item(5).ToString
+            txtContent.Text = frmYYSeek.dsYY.Tables(0).Rows(rowIndex).Item(6).ToString
         Catch
         End Try
     End Sub
@@ -88,11 +88,11 @@ Public Class frmBookingA
     Private Sub seekYY(ByVal id As String)
         Try
             ' Doubling single quotes keeps an id containing ' inside the filter's string literal.
-            Dim dr As DataRow() = frmYYSeek.dsYY.Tables("booking").Select("id='" & Replace(id, "'", "''") & "'")
-            If dr.Length > 0 Then
+            Dim foundRows As DataRow() = frmYYSeek.dsYY.Tables("booking").Select("id='" & Replace(id, "'", "''") & "'")
+            If foundRows.Length > 0 Then
                 ' The index comes from Tables(0) but the row from Tables("booking"), so both must
                 ' be the same table. Saving and converting reuse this index.
-                i = frmYYSeek.dsYY.Tables(0).Rows.IndexOf(dr(0))
+                i = frmYYSeek.dsYY.Tables(0).Rows.IndexOf(foundRows(0))
                 Call bdYY(i)
             Else
                 '有记录绑定，没有记录新增
@@ -117,11 +117,11 @@ Public Class frmBookingA
                 drYY("id") = txtid.Text
                 drYY("ctype") = 1
                 drYY.EndEdit()
-                Dim cmdUp As String = "update visit set ctype=1  where id= ?"
-                Dim da As New OleDb.OleDbCommand
-                da = New OleDb.OleDbCommand(cmdUp, connDB)
-                da.Parameters.AddWithValue("id", txtid.Text)
-                da.ExecuteNonQuery()
+                Dim updateSql As String = "update visit set ctype=1  where id= ?"
+                Dim cmd As New OleDb.OleDbCommand
+                cmd = New OleDb.OleDbCommand(updateSql, connDB)
+                cmd.Parameters.AddWithValue("id", txtid.Text)
+                cmd.ExecuteNonQuery()
                 '从预约表中删除刚处理的记录，datagrid随之更新
                 frmYYSeek.dsYY.Tables("booking").Rows.RemoveAt(i)
                 Me.Close()
