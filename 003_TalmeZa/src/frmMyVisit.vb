@@ -41,15 +41,15 @@ Public Class frmMyVisit
             cmd = New OleDbCommand(strsql, connDB)
             cmd.Parameters.AddWithValue("?", Me.strID)
             dr = cmd.ExecuteReader
-            Dim dtm1, dtm2 As Date
+            Dim visitDate, visitTime As Date
             If dr.Read Then
-                dtm1 = dr("cdate")
-                dtm2 = dr("ctime")
+                visitDate = dr("cdate")
+                visitTime = dr("ctime")
                 ' The date part comes from cdate and the time from ctime, with seconds dropped:
                 ' ctime 14:35:50 gives 14:35:00.
-                Me.DateTimePicker1.Value = New Date(dtm1.Year, dtm1.Month, dtm1.Day, dtm2.Hour, dtm2.Minute, 0)
+                Me.DateTimePicker1.Value = New Date(visitDate.Year, visitDate.Month, visitDate.Day, visitTime.Hour, visitTime.Minute, 0)
                 ' Both pickers hold the same value; DateTimePicker2 shows only HH:mm.
-                Me.DateTimePicker2.Value = New Date(dtm1.Year, dtm1.Month, dtm1.Day, dtm2.Hour, dtm2.Minute, 0)
+                Me.DateTimePicker2.Value = New Date(visitDate.Year, visitDate.Month, visitDate.Day, visitTime.Hour, visitTime.Minute, 0)
                 Me.txtTitle.Text = dr("title")
                 Me.txtCmethod.Text = dr("cmethod")
                 If dr("hr").Equals(DBNull.Value) Then
