@@ -20,8 +20,7 @@ Public Class frmBookingA
                 ' in the order of the ? marks in this statement.
                 Dim updateSql As String = "update visit set cdate=?,ctime=?,title=?,cmethod=?, content=? where id= ?"
 
-                Dim cmd As New OleDb.OleDbCommand
-                cmd = New OleDb.OleDbCommand(updateSql, connDB)
+                Dim cmd As New OleDb.OleDbCommand(updateSql, connDB)
                 cmd.Parameters.AddWithValue("cdate", Format(DateTimePicker1.Value, "yyyy-MM-dd"))
                 cmd.Parameters.AddWithValue("ctime", Format(DateTimePicker2.Value, "HH:mm"))
                 cmd.Parameters.AddWithValue("title", txtTitle.Text)
@@ -118,8 +117,7 @@ Public Class frmBookingA
                 drYY("ctype") = 1
                 drYY.EndEdit()
                 Dim updateSql As String = "update visit set ctype=1  where id= ?"
-                Dim cmd As New OleDb.OleDbCommand
-                cmd = New OleDb.OleDbCommand(updateSql, connDB)
+                Dim cmd As New OleDb.OleDbCommand(updateSql, connDB)
                 cmd.Parameters.AddWithValue("id", txtid.Text)
                 cmd.ExecuteNonQuery()
                 '从预约表中删除刚处理的记录，datagrid随之更新

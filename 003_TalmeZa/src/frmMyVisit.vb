@@ -12,8 +12,7 @@ Public Class frmMyVisit
     Private Sub frmMyVisit_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Try
             Dim str As String = "update visit set state=1 where id= ?"
-            Dim cmd As New OleDbCommand
-            cmd = New OleDbCommand(str, connDB)
+            Dim cmd As New OleDbCommand(str, connDB)
             cmd.Parameters.AddWithValue("?", Me.strID)
             cmd.ExecuteNonQuery()
 
@@ -37,8 +36,7 @@ Public Class frmMyVisit
         Dim dr As OleDbDataReader = Nothing
         Try
 
-            Dim cmd As New OleDbCommand
-            cmd = New OleDbCommand(strsql, connDB)
+            Dim cmd As New OleDbCommand(strsql, connDB)
             cmd.Parameters.AddWithValue("?", Me.strID)
             dr = cmd.ExecuteReader
             Dim visitDate, visitTime As Date

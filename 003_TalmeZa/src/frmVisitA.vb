@@ -112,8 +112,7 @@ Public Class frmVisitA
                 ' OleDb ignores parameter names and binds the values by position, so the
                 ' AddWithValue calls below must stay in the same order as the ? marks.
                 updatesql = "update visit set cdate=?,ctime=?,title=?,cmethod=?, hr=?,content=? where id= ?"
-                Dim MyCommand As New OleDb.OleDbCommand
-                MyCommand = New OleDb.OleDbCommand(updatesql, connDB)
+                Dim MyCommand As New OleDb.OleDbCommand(updatesql, connDB)
                 MyCommand.Parameters.AddWithValue("@cdate", Format(DateTimePicker1.Value, "yyyy-MM-dd"))
                 MyCommand.Parameters.AddWithValue("@ctime", Format(DateTimePicker2.Value, "HH:mm"))
                 MyCommand.Parameters.AddWithValue("@title", txtTitle.Text)
