@@ -44,7 +44,7 @@ Public Class frmBookingA
         Me.Close()
     End Sub
 
-    Private Sub frmBooking_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmBookingA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call iniYY()
         Dim bookingID As String
         Try

@@ -20,7 +20,7 @@ Public Class frmMyVisit
 
         End Try
     End Sub
-    Private Sub frmVisit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMyVisit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' flag picks the source grid in frmMain: 1 is today, 0 is near. Any other value leaves
         ' strID empty.

@@ -4,7 +4,7 @@ Public Class frmVisitA
     ''' frmBFSeek.dsBF.
     ''' </summary>
     Dim i As Short = 0
-    Private Sub frmVisit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmVisitA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Blanks the fields first, so they stay empty if the lookup below fails.
         Call iniBF()
         Try
