@@ -12,8 +12,7 @@ Public Class frmMyVisit
     Private Sub frmMyVisit_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Try
             Dim str As String = "update visit set state=1 where id= ?"
-            Dim cmd As New OleDbCommand
-            cmd = New OleDbCommand(str, connDB)
+            Dim cmd As New OleDbCommand(str, connDB)
             cmd.Parameters.AddWithValue("?", Me.strID)
             cmd.ExecuteNonQuery()
 
@@ -21,7 +20,7 @@ Public Class frmMyVisit
 
         End Try
     End Sub
-    Private Sub frmVisit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMyVisit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' flag picks the source grid in frmMain: 1 is today, 0 is near. Any other value leaves
         ' strID empty.
@@ -37,19 +36,18 @@ Public Class frmMyVisit
         Dim dr As OleDbDataReader = Nothing
         Try
 
-            Dim cmd As New OleDbCommand
-            cmd = New OleDbCommand(strsql, connDB)
+            Dim cmd As New OleDbCommand(strsql, connDB)
             cmd.Parameters.AddWithValue("?", Me.strID)
             dr = cmd.ExecuteReader
-            Dim dtm1, dtm2 As Date
+            Dim visitDate, visitTime As Date
             If dr.Read Then
-                dtm1 = dr("cdate")
-                dtm2 = dr("ctime")
+                visitDate = dr("cdate")
+                visitTime = dr("ctime")
                 ' The date part comes from cdate and the time from ctime, with seconds dropped:
                 ' ctime 14:35:50 gives 14:35:00.
-                Me.DateTimePicker1.Value = New Date(dtm1.Year, dtm1.Month, dtm1.Day, dtm2.Hour, dtm2.Minute, 0)
+                Me.DateTimePicker1.Value = New Date(visitDate.Year, visitDate.Month, visitDate.Day, visitTime.Hour, visitTime.Minute, 0)
                 ' Both pickers hold the same value; DateTimePicker2 shows only HH:mm.
-                Me.DateTimePicker2.Value = New Date(dtm1.Year, dtm1.Month, dtm1.Day, dtm2.Hour, dtm2.Minute, 0)
+                Me.DateTimePicker2.Value = New Date(visitDate.Year, visitDate.Month, visitDate.Day, visitTime.Hour, visitTime.Minute, 0)
                 Me.txtTitle.Text = dr("title")
                 Me.txtCmethod.Text = dr("cmethod")
                 If dr("hr").Equals(DBNull.Value) Then
