@@ -27,7 +27,7 @@ Public Class frmOrder
     ''' </summary>
     Private Sub frmOrder_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim mydate As Date
-        Dim strmon As String, strday As String, stah As String
+        Dim strmon As String, strday As String, strSeq As String
         Dim oCmd As OleDbCommand
 
         ' Stored amounts are read as Int16 below; the quantity spinner takes them all, not only
@@ -44,13 +44,13 @@ Public Class frmOrder
             Dim autoindex = oCmd.ExecuteScalar()
             Select Case Len(autoindex.ToString)
                 Case 0
-                    stah = "001"
+                    strSeq = "001"
                 Case 1
-                    stah = "00" & autoindex.ToString
+                    strSeq = "00" & autoindex.ToString
                 Case 2
-                    stah = "0" & autoindex.ToString
+                    strSeq = "0" & autoindex.ToString
                 Case Else
-                    stah = autoindex.ToString
+                    strSeq = autoindex.ToString
             End Select
 
             mydate = System.DateTime.Now
@@ -67,7 +67,7 @@ Public Class frmOrder
             ' The ID is D, a two-digit year, a two-digit month and day, then the sequence. Month
             ' 6, day 5 and sequence 8 end in 0605008. Past 999 the sequence keeps all its digits
             ' and the ID grows by one character.
-            id.Text = "D" & mydate.Year.ToString.Substring(2, 2) & strmon & strday & stah
+            id.Text = "D" & mydate.Year.ToString.Substring(2, 2) & strmon & strday & strSeq
 
             cusID.Text = frmCus.txtCusID.Text
             txtLinkman.Text = frmCus.txtCusName.Text
@@ -183,23 +183,23 @@ Public Class frmOrder
             da1.Fill(ds1, "orderdetail")
 
             '如果产品列表已有，则打勾
-            Dim s As Short
-            Dim ss As Short
-            For s = 0 To DataGridViewOrderDetail.Rows.Count - 1
-                For ss = 0 To ds1.Tables("orderdetail").Rows.Count - 1
+            Dim i As Short
+            Dim j As Short
+            For i = 0 To DataGridViewOrderDetail.Rows.Count - 1
+                For j = 0 To ds1.Tables("orderdetail").Rows.Count - 1
                     ' After the checkbox column is inserted, cells 1 to 8 are serial, spec, unit,
                     ' name, price, amount, discount and age. The detail query returns serial,
                     ' name, price, amount, discount and age in that order. For ticked products,
                     ' the stored price, quantity and discount replace the catalogue defaults.
-                    If DataGridViewOrderDetail.Rows(s).Cells(1).Value = ds1.Tables("orderdetail").Rows(ss)(0).ToString Then
+                    If DataGridViewOrderDetail.Rows(i).Cells(1).Value = ds1.Tables("orderdetail").Rows(j)(0).ToString Then
 
-                        DataGridViewOrderDetail.Rows(s).Cells(0).Value = True
-                        DataGridViewOrderDetail.Rows(s).Cells(5).Value = Convert.ToDouble(ds1.Tables("orderdetail").Rows(ss)(2).ToString)
+                        DataGridViewOrderDetail.Rows(i).Cells(0).Value = True
+                        DataGridViewOrderDetail.Rows(i).Cells(5).Value = Convert.ToDouble(ds1.Tables("orderdetail").Rows(j)(2).ToString)
                         ' An amount outside the Int16 range throws here, and the outer Catch then
                         ' ends the marking for all remaining rows.
-                        DataGridViewOrderDetail.Rows(s).Cells(6).Value = Convert.ToInt16(ds1.Tables("orderdetail").Rows(ss)(3).ToString)
-                        DataGridViewOrderDetail.Rows(s).Cells(7).Value = Convert.ToDecimal(ds1.Tables("orderdetail").Rows(ss)(4).ToString)
-                        DataGridViewOrderDetail.Rows(s).Cells(8).Value = Convert.ToDouble(ds1.Tables("orderdetail").Rows(ss)(5).ToString)
+                        DataGridViewOrderDetail.Rows(i).Cells(6).Value = Convert.ToInt16(ds1.Tables("orderdetail").Rows(j)(3).ToString)
+                        DataGridViewOrderDetail.Rows(i).Cells(7).Value = Convert.ToDecimal(ds1.Tables("orderdetail").Rows(j)(4).ToString)
+                        DataGridViewOrderDetail.Rows(i).Cells(8).Value = Convert.ToDouble(ds1.Tables("orderdetail").Rows(j)(5).ToString)
                     End If
                 Next
             Next
