@@ -34,13 +34,13 @@ Public Class frmSale
             DataGridViewOrderDetail.Columns.Clear()
 
 
-            Dim queryProduct As String
+            Dim query As String
             Dim daproduct As New OleDbDataAdapter
             Dim dsproduct As New DataSet
             ' Every product starts as quantity 1 at discount 10.0, which means no reduction, so
             ' the line total (age) starts equal to the unit price.
-            queryProduct = "select serial,spec,unit,name,p_sale as price,1 as amount ,10.0 as discount ,p_sale as age  from product  order by serial asc"
-            Dim cmdGetProduct = New OleDbCommand(queryProduct, modMain.connDB)
+            query = "select serial,spec,unit,name,p_sale as price,1 as amount ,10.0 as discount ,p_sale as age  from product  order by serial asc"
+            Dim cmdGetProduct = New OleDbCommand(query, modMain.connDB)
             daproduct.SelectCommand = cmdGetProduct
             daproduct.Fill(dsproduct, "product")
             DataGridViewOrderDetail.DataSource = dsproduct.Tables("product")
@@ -82,29 +82,29 @@ Public Class frmSale
 
             '载入定单详情
 
-            queryProduct = "select serial,name,price,amount ,discount,(price * discount/10* amount) as age  from orderdetail   where orderid= ?"
+            query = "select serial,name,price,amount ,discount,(price * discount/10* amount) as age  from orderdetail   where orderid= ?"
 
-            Dim queryDA = New OleDbDataAdapter()
-            Dim dsorderd As New DataSet
+            Dim daDetail = New OleDbDataAdapter()
+            Dim dsDetail As New DataSet
 
             ' Discount is a rate out of 10. For example, price 20, quantity 3 and discount 8.5
             ' give 20 * 8.5 / 10 * 3 = 51.
-            Dim cmdGetProducts = New OleDbCommand(queryProduct, modMain.connDB)
-            cmdGetProducts.Parameters.AddWithValue("orderid", id.Text)
-            queryDA.SelectCommand = cmdGetProducts
-            queryDA.Fill(dsorderd, "orderdetail")
+            Dim cmdGetDetail = New OleDbCommand(query, modMain.connDB)
+            cmdGetDetail.Parameters.AddWithValue("orderid", id.Text)
+            daDetail.SelectCommand = cmdGetDetail
+            daDetail.Fill(dsDetail, "orderdetail")
             ' Int16 counters overflow past 32,767 rows.
             Dim i, j As Int16
             For i = 0 To Me.DataGridViewOrderDetail.Rows.Count - 1
-                For j = 0 To dsorderd.Tables("orderdetail").Rows.Count - 1
+                For j = 0 To dsDetail.Tables("orderdetail").Rows.Count - 1
                     ' Lines are matched to products by serial. If an order holds the same serial
                     ' twice, the later line overwrites the earlier one.
-                    If Me.DataGridViewOrderDetail.Rows(i).Cells(1).Value = dsorderd.Tables("orderdetail").Rows(j)(0).ToString Then
+                    If Me.DataGridViewOrderDetail.Rows(i).Cells(1).Value = dsDetail.Tables("orderdetail").Rows(j)(0).ToString Then
                         Me.DataGridViewOrderDetail.Rows(i).Cells(0).Value = True
-                        Me.DataGridViewOrderDetail.Rows(i).Cells(5).Value = Convert.ToDouble(dsorderd.Tables("orderdetail").Rows(j)(2).ToString)
-                        Me.DataGridViewOrderDetail.Rows(i).Cells(6).Value = Convert.ToInt16(dsorderd.Tables("orderdetail").Rows(j)(3).ToString)
-                        Me.DataGridViewOrderDetail.Rows(i).Cells(7).Value = Convert.ToDecimal(dsorderd.Tables("orderdetail").Rows(j)(4).ToString)
-                        Me.DataGridViewOrderDetail.Rows(i).Cells(8).Value = Convert.ToDouble(dsorderd.Tables("orderdetail").Rows(j)(5).ToString)
+                        Me.DataGridViewOrderDetail.Rows(i).Cells(5).Value = Convert.ToDouble(dsDetail.Tables("orderdetail").Rows(j)(2).ToString)
+                        Me.DataGridViewOrderDetail.Rows(i).Cells(6).Value = Convert.ToInt16(dsDetail.Tables("orderdetail").Rows(j)(3).ToString)
+                        Me.DataGridViewOrderDetail.Rows(i).Cells(7).Value = Convert.ToDecimal(dsDetail.Tables("orderdetail").Rows(j)(4).ToString)
+                        Me.DataGridViewOrderDetail.Rows(i).Cells(8).Value = Convert.ToDouble(dsDetail.Tables("orderdetail").Rows(j)(5).ToString)
                     End If
                 Next
 
