@@ -88,9 +88,9 @@ Public Class frmSaleSeek
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         Try
             ' Cells(0) is orderid because it comes first in the select list.
-            Dim SaleIdUpDate As String = DataGridViewOrder.CurrentRow.Cells(0).Value
-            Dim FrmOrderUpDate As New frmSale
-            FrmOrderUpDate.ShowDialog()
+            Dim orderID As String = DataGridViewOrder.CurrentRow.Cells(0).Value
+            Dim saleForm As New frmSale
+            saleForm.ShowDialog()
         Catch ex As Exception
             MsgBox("没有选定订单")
         End Try
@@ -107,9 +107,9 @@ Public Class frmSaleSeek
 
     Private Sub DataGridViewOrder_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridViewOrder.DoubleClick
         Try
-            Dim SaleIdUpDate As String = DataGridViewOrder.CurrentRow.Cells(0).Value
-            Dim FrmOrderUpDate As New frmSale
-            FrmOrderUpDate.ShowDialog()
+            Dim orderID As String = DataGridViewOrder.CurrentRow.Cells(0).Value
+            Dim saleForm As New frmSale
+            saleForm.ShowDialog()
         Catch ex As Exception
 
         End Try
