@@ -13,11 +13,11 @@ Public Class frmYYSeek
             ' Old columns are cleared first so headers and visibility are reapplied to the new
             ' column set.
             DataGridView1.Columns.Clear()
-            Dim Comm1 As New OleDbCommand(sql, connDB)
+            Dim cmd As New OleDbCommand(sql, connDB)
             ' Reset drops the previous table and schema, so Fill rebuilds "booking" from this
             ' query alone.
             dsYY.Reset()
-            daYY.SelectCommand = Comm1
+            daYY.SelectCommand = cmd
             daYY.Fill(dsYY, "booking")
             ' Mono's grid makes its columns anew when its handle is made, which would undo the
             ' settings below: the handle is made first.
@@ -117,9 +117,9 @@ Public Class frmYYSeek
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         If MsgBox("确实要删除此条记录吗?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "询问") = MsgBoxResult.Yes Then
             Try
-                Dim dr2 As DataRow = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
-                DeleteVisit(dr2("id"))
-                dr2.Delete()
+                Dim dr As DataRow = CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row
+                DeleteVisit(dr("id"))
+                dr.Delete()
                 dsYY.AcceptChanges()
             Catch ex As Exception
                 MsgBox(ex.Message)
