@@ -2,8 +2,8 @@ Imports System.Data.OleDb
 Public Class frmYYSeek
     Public daYY As New OleDbDataAdapter
     ''' <summary>
-    ''' The builder derives the delete statement from daYY's current select command, so the delete
-    ''' at 296 works only after a query has been bound and its columns include the key id.
+    ''' The builder derives its statements from daYY's current select command; 删除 does not use
+    ''' it, since the two-table select leaves it no delete: it calls DeleteVisit.
     ''' </summary>
     Dim cbYY As New OleDbCommandBuilder(daYY)
     Public dsYY As New DataSet
